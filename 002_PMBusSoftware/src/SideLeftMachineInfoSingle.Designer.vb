@@ -1,0 +1,47 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class SideLeftMachineInfoSingle
+    Inherits SideLeftMachineInfoBase
+
+    'Component 覆寫 Dispose 以清除元件清單。
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    '為設計工具的必要項
+    Private components As System.ComponentModel.IContainer
+
+    '注意: 以下為設計工具所需的程序
+    '可以使用設計工具進行修改。
+    '請不要使用程式碼編輯器進行修改。
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.PanelAll.SuspendLayout()
+        Me.PanelRunningStatus.SuspendLayout()
+        Me.PanelChannelStatus.SuspendLayout()
+        Me.PanelPowerSupplyInformation.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'SideLeftMachineInfoSingle
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.Name = "SideLeftMachineInfoSingle"
+        Me.PanelAll.ResumeLayout(False)
+        Me.PanelRunningStatus.ResumeLayout(False)
+        Me.PanelRunningStatus.PerformLayout()
+        Me.PanelChannelStatus.ResumeLayout(False)
+        Me.PanelChannelStatus.PerformLayout()
+        Me.PanelPowerSupplyInformation.ResumeLayout(False)
+        Me.PanelPowerSupplyInformation.PerformLayout()
+        Me.ResumeLayout(False)
+
+    End Sub
+
+End Class

@@ -1,0 +1,6 @@
+''' <summary>
+''' All controls and layout live in the designer half of this partial class.
+''' </summary>
+Public Class frmResponse
+
+End Class
