@@ -18,6 +18,10 @@ Public Class C_IO
 #Region "Events of C_IO"
     Public Event EventReceived(ByVal C_EVENT As C_Event)
 #End Region
+    Public Enum MsgAckType
+        GET_ACK_NO_ERROR = 0
+        ACK_PACKET_CRC_ERROR = IO_ERROR_CODE.ACK_CRC_Error
+    End Enum
 #Region "Constructers Of C_IO"
     Public Sub New()
         With C_COMPort

@@ -140,9 +140,9 @@ Public Class C_CommandSet
             m_CMDItemsAll.Clear()
             For Each iXmlNode In iXmlNodelist
                 in_Cmd = New C_Command
-                in_Cmd.m_sCommandID = iXmlNode.Attributes.Item("ID").InnerText.ToString.ToUpper.Trim
-                in_Cmd.m_sCmdCode = iXmlNode.Attributes.Item("Head").InnerText.ToString.ToUpper.Trim
-                in_sLenArea = iXmlNode.Attributes.Item("DataLen").InnerText.ToString.Trim
+                in_Cmd.m_sCommandID = iXmlNode.Attributes("ID").InnerText.ToString.ToUpper.Trim
+                in_Cmd.m_sCmdCode = iXmlNode.Attributes("Head").InnerText.ToString.ToUpper.Trim
+                in_sLenArea = iXmlNode.Attributes("DataLen").InnerText.ToString.Trim
                 ' "?" marks a length that is not fixed and is stored as -1. Any other non-numeric
                 ' DataLen throws on the conversion to Integer.
                 If in_sLenArea = "?" Then
@@ -150,8 +150,8 @@ Public Class C_CommandSet
                 Else
                     in_Cmd.m_iDataLength = in_sLenArea
                 End If
-                in_Cmd.m_sActiveArea = iXmlNode.Attributes.Item("ActiveArea").InnerText.ToString.ToUpper.Trim
-                in_Cmd.m_sCmdType = iXmlNode.Attributes.Item("Type").InnerText.ToString.Trim
+                in_Cmd.m_sActiveArea = iXmlNode.Attributes("ActiveArea").InnerText.ToString.ToUpper.Trim
+                in_Cmd.m_sCmdType = iXmlNode.Attributes("Type").InnerText.ToString.Trim
                 m_CMDItemsAll.Add(in_Cmd)
             Next
 
@@ -162,8 +162,8 @@ Public Class C_CommandSet
             Dim eCode As DataSet_E.ErrorCodeRow
             For Each iXmlNode In iXmlNodelist
                 eCode = DS.ErrorCode.NewErrorCodeRow
-                eCode.EID = iXmlNode.Attributes.Item("EID").InnerText.ToString
-                eCode.EDesc = iXmlNode.Attributes.Item("EDesc").InnerText.ToString
+                eCode.EID = iXmlNode.Attributes("EID").InnerText.ToString
+                eCode.EDesc = iXmlNode.Attributes("EDesc").InnerText.ToString
                 DS.ErrorCode.AddErrorCodeRow(eCode)
             Next
         Catch ex As Exception

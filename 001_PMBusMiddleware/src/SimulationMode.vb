@@ -414,7 +414,7 @@ Public Class SimulationMode
 
                             For temp As Integer = Me.GetCMDBeginIndex To Me.m_rows.Count - 1
                                 If (Me.m_rows(temp)(0) = "GET_MODULE_STATUS") Then
-                                    Dim origin As C_Command = CType(m_pIO.C_CommandSet.ZenreTec_FindCommand("DC"), C_Command)
+                                    Dim origin As C_Command = CType(m_pIO.C_CommandSet.Delta_TED_FindCommand("DC"), C_Command)
 
                                     Dim temCMD As C_Command = CType(origin.ShallowCopy(), C_Command)
 
@@ -471,7 +471,7 @@ Public Class SimulationMode
 
                             For temp As Integer = Me.GetCMDBeginIndex To Me.m_rows.Count - 1
                                 If (Me.m_rows(temp)(0) = "GET_MODULE_STATUS") Then
-                                    Dim origin As C_Command = CType(m_pIO.C_CommandSet.ZenreTec_FindCommand("DC"), C_Command)
+                                    Dim origin As C_Command = CType(m_pIO.C_CommandSet.Delta_TED_FindCommand("DC"), C_Command)
 
                                     Dim temCMD As C_Command = CType(origin.ShallowCopy(), C_Command)
 
@@ -559,7 +559,7 @@ Public Class SimulationMode
             ElseIf tempArray(2) = "08" Then
                 'mfr defined read
 
-                Me.GetCoefficientsTarget = cmdSetCopy.ZenreTec_GetCmdID(tempArray(5))
+                Me.GetCoefficientsTarget = cmdSetCopy.Delta_TED_GetCmdID(tempArray(5))
 
                 ' Mfr defined reads are looked up under "ID:TARGET", so such rows must be named in
                 ' that combined form.

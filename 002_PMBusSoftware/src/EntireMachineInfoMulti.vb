@@ -20,7 +20,7 @@ Public Class EntireMachineInfoMulti
 
         Dim m_secondRow As Integer
 
-        Dim m_InfoModel As InfoModel = GlobalModule.listInfoModel.Item(GetModelNameSelectedIndex)
+        Dim m_InfoModel As InfoModel = GlobalData.listInfoModel.Item(GetModelNameSelectedIndex)
         '取得所有Sub System
         m_alModuleCode = m_InfoModel.GetModuleCurrentCode
         m_secondRow = m_alModuleCode.Count '第2行的高度
@@ -102,7 +102,7 @@ Public Class EntireMachineInfoMulti
     ''' <remarks></remarks>
     Public Overrides Sub SetControlItem_STATUS_WORD(ByVal iModuleNo As Integer, ByVal iOutputNo As Integer, argbColor As Color, ByVal sWord As String)
         Dim m_alModuleCode As ArrayList
-        Dim m_InfoModel As InfoModel = GlobalModule.listInfoModel.Item(GetModelNameSelectedIndex)
+        Dim m_InfoModel As InfoModel = GlobalData.listInfoModel.Item(GetModelNameSelectedIndex)
         m_alModuleCode = m_InfoModel.GetModuleCurrentCode
         '取得所有Sub System
         Dim channelStatus As ChannelStatus = Nothing
@@ -186,7 +186,7 @@ Public Class EntireMachineInfoMulti
         SetControlItem_READ_VIN()
 
         Dim m_alModuleCode As ArrayList
-        Dim m_InfoModel As InfoModel = GlobalModule.listInfoModel.Item(GetModelNameSelectedIndex)
+        Dim m_InfoModel As InfoModel = GlobalData.listInfoModel.Item(GetModelNameSelectedIndex)
         m_alModuleCode = m_InfoModel.GetModuleCurrentCode
 
         ' Row indexing must match CreateAllChannelStatus: rows 1..n in developer mode, rows 0..n-1
@@ -248,7 +248,7 @@ Public Class EntireMachineInfoMulti
         lbInputVoltage.Visible = True
         lbREAD_VIN.Visible = True
 
-        Dim m_InfoModel As InfoModel = GlobalModule.listInfoModel.Item(GetModelNameSelectedIndex)
+        Dim m_InfoModel As InfoModel = GlobalData.listInfoModel.Item(GetModelNameSelectedIndex)
         Dim m_slotAmount As Integer = m_InfoModel.GetSlotAmount
 
         '若槽數大於4時，則將FAN SPEED2顯示出來

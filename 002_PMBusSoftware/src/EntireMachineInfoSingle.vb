@@ -30,7 +30,7 @@ Public Class EntireMachineInfoSingle
         Dim m_rowNo As Integer
 
 
-        Dim m_InfoModel As InfoModel = GlobalModule.listInfoModel.Item(GetModelNameSelectedIndex)
+        Dim m_InfoModel As InfoModel = GlobalData.listInfoModel.Item(GetModelNameSelectedIndex)
 
         '取得所有Sub System
         m_alSubSystemCode = m_InfoModel.GetModuleCurrentCode

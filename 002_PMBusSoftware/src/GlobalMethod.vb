@@ -199,7 +199,7 @@ Module GlobalMethod
         Dim tempInfoModel As InfoModel = CType(GlobalData.listInfoModel(GetModelNameSelectedIndex), InfoModel)
         SwitchIntoNewPage()
 
-        Dim iModuleNo As Integer = tempInfoModel(iModuleClickedForModuleNo)
+        Dim iModuleNo As Integer = tempInfoModel.GetModuleCurrentCode(iModuleClickedForModuleNo)
         If iModuleNo = 3 Then
             SwitchIntoNewPhase()
         End If
@@ -214,7 +214,7 @@ Module GlobalMethod
         Dim tempPage As Integer = SwitchBackOriginalPageIfExist()
         ' This local hides the shared iModuleClickedForPage of the same name.
         Dim iModuleClickedForPage As Integer = tempInfoModel.PageConvertToModuleNo(tempPage)
-        iModuleNo = tempInfoModel(iModuleClickedForPage)
+        iModuleNo = tempInfoModel.GetModuleCurrentCode(iModuleClickedForPage)
         If iModuleNo = 3 Then
             SwitchBackOriginalPhaseIfExist()
         End If

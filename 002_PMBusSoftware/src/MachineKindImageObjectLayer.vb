@@ -351,7 +351,7 @@ Public Class MachineKindImageObjectLayer
                     If iReturn = -1 Then
                         Return False
                     ElseIf iReturn = 1 Then
-                        Dim sResult As New Text.StringBuilder
+                        Dim sResult As New System.Text.StringBuilder
                         For Each hex As Char In R_STRING_CAPABILITY
                             ' A non-hex character throws FormatException. An empty string leaves
                             ' no bits, and Capability(3) then throws.

@@ -15,6 +15,14 @@ Public Class MachineKindMulti
         InitializeComponent()
         ' Add any initialization after the InitializeComponent() call.
     End Sub
+    ''' <summary>
+    ''' Multi-slot layouts poll through the multi command and coefficient sets.
+    ''' </summary>
+    Public Sub New(ByRef refModel As InfoModel)
+        MyBase.New(refModel, New AppCmdSetMulti, New CoefficientSetMulti)
+        Me.m_formPFC = Nothing
+        InitializeComponent()
+    End Sub
 
     ''' <summary>
     ''' Created once and reused on later calls; it is always left hidden here.

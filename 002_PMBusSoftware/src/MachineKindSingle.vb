@@ -1,5 +1,10 @@
 Imports System.Text
 Public Class MachineKindSingle : Inherits MachineKindBase
+    Public Sub New(ByRef refModel As InfoModel)
+        MyBase.New(refModel, New AppCmdSetSingle, New CoefficientSetSingle)
+        InitializeComponent()
+        Initialize()
+    End Sub
     ''' <summary>
     ''' Set this form size
     ''' </summary>

@@ -219,7 +219,8 @@ Partial Class OutputBase
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(9.0!, 18.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.AutoSize = True
+        ' Off: under Mono an AutoSize form in a table cell keeps resizing and never lets DoEvents return.
+        Me.AutoSize = False
         Me.BackColor = System.Drawing.Color.White
         Me.ClientSize = New System.Drawing.Size(188, 262)
         Me.Controls.Add(Me.RightSidePnl_DC)

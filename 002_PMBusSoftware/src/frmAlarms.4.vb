@@ -636,4 +636,18 @@ Partial Public Class frmAlarms
     Private Sub btnREAD_FAULTS_Click(sender As Object, e As EventArgs) Handles btnREAD_FAULTS.Click
         miAlarmsInit()
     End Sub
+    ''' <summary>
+    ''' Sends CLEAR_FAULT (send byte) to the page and phase selected at load, then reads again.
+    ''' </summary>
+    Private Sub btnCLEAR_FAULTS_Click(sender As Object, e As EventArgs) Handles btnCLEAR_FAULTS.Click
+        Dim sStatus As String = g_GW.MEG2K1X1Function.CLEAR_FAULT(Convert.ToByte(sAdapAddr, 16), Convert.ToByte("80", 16), Convert.ToByte("0A", 16), False, False)
+        If sStatus = "" Then
+            miAlarmsInit()
+        Else
+            MsgBox("Error :" & sStatus, , "Management System")
+        End If
+    End Sub
+    Private Sub btnExit_Click(sender As Object, e As EventArgs) Handles btnExit.Click
+        Me.Close()
+    End Sub
 End Class

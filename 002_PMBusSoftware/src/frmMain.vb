@@ -752,9 +752,13 @@ Public Class frmMain
     End Function
 
     Sub miBasicSettingsInit()
+        frmBasicSettings.ShowDialog()
+        Timer_ScanAddr.Start()
     End Sub
 
     Sub miCommonSettingsInit()
+        frmCommonSettings.ShowDialog()
+        Timer_ScanAddr.Start()
     End Sub
     Sub miDeveloperInit()
     End Sub

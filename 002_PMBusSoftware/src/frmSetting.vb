@@ -48,6 +48,36 @@ Public Class frmSetting
 
     End Sub
 
+    ''' <summary>
+    ''' Writes only what differs from the values read at load: REMOTE_CONTROL, the output voltage
+    ''' set point (through the VOUT_COMMAND coefficients) and OPERATION bit 7.
+    ''' </summary>
+    Private Sub btnApply_Click(sender As Object, e As System.EventArgs) Handles btnApply.Click
+        Dim cmdSet As AppCmdSet = m_refSlotOutput.GetAppCmdSet
+
+        If gbRemoteControl.Enabled Then
+            Dim sREMOTE_CONTROL As String = If(rbRemote_Control.Checked, "01", "00")
+            If sREMOTE_CONTROL <> m_sREMOTE_CONTROL AndAlso cmdSet.W_REMOTE_CONTROL(sREMOTE_CONTROL) = 1 Then
+                m_sREMOTE_CONTROL = sREMOTE_CONTROL
+            End If
+        End If
+
+        If gbCC_CV_Mode.Enabled And tBarVOUT_COMMAND.Value <> CInt(m_refSlotOutput.GetValue_VOUT_COMMAND * 100) Then
+            Dim coeff As Coefficient = m_refSlotOutput.GetCoefficientSet.GET_VOUT_COMMAND
+            Dim decVOUT_COMMAND As Decimal = GlobalMethod.HandleCoefficientInverse(tBarVOUT_COMMAND.Value / 100, coeff.GetM, coeff.GetB, coeff.GetR)
+            If cmdSet.VOUT_COMMAND_W(decVOUT_COMMAND) = 1 Then
+                m_refSlotOutput.SetValue_VOUT_COMMAND(decVOUT_COMMAND)
+            End If
+        End If
+
+        If gbOperation.Enabled AndAlso m_baOPERATION.Item(7) <> rbOperation_ON.Checked Then
+            m_baOPERATION.Item(7) = rbOperation_ON.Checked
+            cmdSet.W_OPERATION(m_baOPERATION)
+        End If
+
+        btnApply.Enabled = False
+    End Sub
+
     Public Sub New(ByRef refSlotOutput As OutputBase)
         ' 設計工具需要此呼叫。
         InitializeComponent()

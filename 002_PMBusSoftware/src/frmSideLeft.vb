@@ -10,7 +10,7 @@ Public Class frmSideLeft
     Public Sub New(ByRef refAppCmdSet As AppCmdSet, ByRef refCoefficientSet As CoefficientSet)
         InitializeComponent()
 
-        Dim m_InfoModel As InfoModel = GlobalModule.listInfoModel.Item(GlobalMethod.GetModelNameSelectedIndex)
+        Dim m_InfoModel As InfoModel = GlobalData.listInfoModel.Item(GlobalMethod.GetModelNameSelectedIndex)
         Dim m_slotAmount As Integer = m_InfoModel.GetSlotAmount
 
 

@@ -34,7 +34,7 @@ Public Class frmSideRight
         MixedModuleAmount = 1
         Dim ColumnIndex As Integer = 1
         m_SlotOutput.Clear()
-        Dim infoModel As InfoModel = CType(GlobalModule.listInfoModel(GlobalMethod.GetModelNameSelectedIndex), InfoModel)
+        Dim infoModel As InfoModel = CType(GlobalData.listInfoModel(GlobalMethod.GetModelNameSelectedIndex), InfoModel)
         Dim SlotAmount As Integer = infoModel.GetSlotAmount
         If (SlotAmount > 1) Then
             Dim slotCodeList As ArrayList = infoModel.GetModuleCurrentCode
@@ -141,7 +141,7 @@ Public Class frmSideRight
     End Sub
 
     Private Sub SetPhysicalImageSize()
-        Dim infoModel As InfoModel = CType(GlobalModule.listInfoModel(GlobalMethod.GetModelNameSelectedIndex), InfoModel)
+        Dim infoModel As InfoModel = CType(GlobalData.listInfoModel(GlobalMethod.GetModelNameSelectedIndex), InfoModel)
         Dim SlotAmount As Integer = infoModel.GetSlotAmount
         If (SlotAmount > 1) Then
             ' Each slot is 125 px plus a 100 px margin, so 4 slots give 100 + 500 = 600.
@@ -155,7 +155,7 @@ Public Class frmSideRight
     End Sub
 
     Private Sub LoadPhysicalImage()
-        Dim infoModel As InfoModel = CType(GlobalModule.listInfoModel(GlobalMethod.GetModelNameSelectedIndex), InfoModel)
+        Dim infoModel As InfoModel = CType(GlobalData.listInfoModel(GlobalMethod.GetModelNameSelectedIndex), InfoModel)
         Dim imageName As String = infoModel.GetBackgroundImage & ".jpg"
         ' A relative path, resolved against the process working directory.
         Dim imagePath As String = ".\" & imageName
@@ -172,7 +172,7 @@ Public Class frmSideRight
     End Sub
 
     Private Sub SetModuleImageSize()
-        Dim infoModel As InfoModel = CType(GlobalModule.listInfoModel(GlobalMethod.GetModelNameSelectedIndex), InfoModel)
+        Dim infoModel As InfoModel = CType(GlobalData.listInfoModel(GlobalMethod.GetModelNameSelectedIndex), InfoModel)
         Dim SlotAmount As Integer = infoModel.GetSlotAmount
         Dim MixedModuleAmount As Integer = infoModel.GetModuleCurrentCode.Count
         If (SlotAmount > 1) Then
@@ -186,7 +186,7 @@ Public Class frmSideRight
     End Sub
 
     Private Sub LoadModuleImage()
-        Dim infoModel As InfoModel = CType(GlobalModule.listInfoModel(GlobalMethod.GetModelNameSelectedIndex), InfoModel)
+        Dim infoModel As InfoModel = CType(GlobalData.listInfoModel(GlobalMethod.GetModelNameSelectedIndex), InfoModel)
         Dim slotCodeList As ArrayList = infoModel.GetModuleCurrentCode
         Dim cloneArrayCode As ArrayList = slotCodeList.Clone
         ' Reverse works in place on the copy, so the model's lists keep their order. Column 0
@@ -275,7 +275,7 @@ Public Class frmSideRight
 
     Private Sub SetSlotCellSize()
 
-        Dim infoModel As InfoModel = CType(GlobalModule.listInfoModel(GlobalMethod.GetModelNameSelectedIndex), InfoModel)
+        Dim infoModel As InfoModel = CType(GlobalData.listInfoModel(GlobalMethod.GetModelNameSelectedIndex), InfoModel)
         Dim SlotAmount As Integer = infoModel.GetSlotAmount
         Dim MixedModuleAmount As Integer = infoModel.GetModuleCurrentCode.Count
         If (SlotAmount > 1) Then
@@ -294,7 +294,7 @@ Public Class frmSideRight
 
     Private Sub LoadSlotCell()
 
-        Dim infoModel As InfoModel = CType(GlobalModule.listInfoModel(GlobalMethod.GetModelNameSelectedIndex), InfoModel)
+        Dim infoModel As InfoModel = CType(GlobalData.listInfoModel(GlobalMethod.GetModelNameSelectedIndex), InfoModel)
         Dim slotCodeList As ArrayList = infoModel.GetModuleCurrentCode 'load card code list
         Dim MixedModuleAmount As Integer = slotCodeList.Count 'the amount of card 
         Dim SlotAmount As Integer = infoModel.GetSlotAmount
