@@ -74,7 +74,7 @@ Partial Class OutputMulti
         'OutputMulti
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(9.0!, 18.0!)
-        Me.AutoSize = True
+        Me.AutoSize = False
         Me.ClientSize = New System.Drawing.Size(188, 262)
         Me.Margin = New System.Windows.Forms.Padding(6)
         Me.Name = "OutputMulti"

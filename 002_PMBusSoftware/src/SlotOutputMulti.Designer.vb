@@ -51,7 +51,7 @@ Partial Class SlotOutputMulti
         'SlotOutputMulti
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(9.0!, 18.0!)
-        Me.AutoSize = True
+        Me.AutoSize = False
         Me.ClientSize = New System.Drawing.Size(188, 525)
         Me.Margin = New System.Windows.Forms.Padding(9)
         Me.Name = "SlotOutputMulti"
