@@ -571,6 +571,24 @@ Public Class SimulationMode
 
                 ElseIf sID = "NON_PMBUS_READ_ADDR" Then
 
+                ElseIf sID = "CLEAR_FAULT" Then
+                    ' The unit clears its faults: the data bytes of every STATUS_ row in the
+                    ' selected section (up to the next PAGE or PHASE row) become 00, with a new CRC.
+                    For index As Integer = Me.GetCMDBeginIndex + 1 To Me.m_rows.Count - 1
+                        If Me.m_rows(index)(0) = "PAGE" Or Me.m_rows(index)(0) = "PHASE" Then Exit For
+                        If Me.m_rows(index)(0).StartsWith("STATUS_") Then
+                            Dim iLast As Integer = Me.m_rows(index).Length - 3
+                            Dim acFrame(iLast - 1) As Byte
+                            For val As Integer = 1 To iLast
+                                If val >= 5 Then Me.m_rows(index)(val) = "00"
+                                acFrame(val - 1) = Convert.ToByte(Me.m_rows(index)(val), 16)
+                            Next
+                            Dim acCrc As Byte() = BitConverter.GetBytes(ComputeCrc16(acFrame))
+                            Me.m_rows(index)(iLast + 1) = acCrc(0).ToString("X2")
+                            Me.m_rows(index)(iLast + 2) = acCrc(1).ToString("X2")
+                            bIsUpdate = True
+                        End If
+                    Next
                 Else
                     MsgBox(" Com Port Write 目前未處理的命令 " + sID + " " + sCMDString)
                 End If
