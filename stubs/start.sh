@@ -8,13 +8,13 @@ set -e
 root="$(cd "$(dirname "$0")/.." && pwd)"
 unit="${1:-single}"
 exe="$root/002_PMBusSoftware/src/bin/Debug/net48/PMBus_Software.exe"
-[ -f "$exe" ] || dotnet build "$root/002_PMBusSoftware/src/PMBusSoftware.vbproj" -nologo -v q
+dotnet build "$root/002_PMBusSoftware/src/PMBusSoftware.vbproj" -nologo -v q >/dev/null
 run="$root/run"
 mkdir -p "$run"
 cp "$root/stubs/units/$unit/TestSimulationMode.txt" "$run/"
 printf 'Item,Value\nTestSimulationMode,1\n' > "$run/TestManageMode.txt"
 [ "$2" = "dev" ] && printf 'TestDeveloperMode,1\n' >> "$run/TestManageMode.txt"
-cp "$root"/002_PMBusSoftware/src/*.xml "$run/" 2>/dev/null || true
+cp "$(dirname "$exe")"/SIMU-*.xml "$run/"
 for f in "$root"/stubs/units/*.jpg; do
   cp "$f" "$run/"
   cp "$f" "$run/.\\$(basename "$f")"      # libgdiplus opens Image.FromFile(".\x.jpg") literally
