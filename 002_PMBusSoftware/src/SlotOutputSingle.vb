@@ -102,4 +102,13 @@ Public Class SlotOutputSingle
         End If
     End Sub
 
+    ''' <summary>
+    ''' The base timer refreshes the V/I/T charts; this keeps the fan chart fed the same way.
+    ''' </summary>
+    Private Sub FanChartUpdate(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ParameterUpdateTimer.Tick
+        m_frmFan.ValueQueue = FanQueue.GetValueQueue
+        m_frmFan.TimeQueue = FanQueue.GetTimeQueue
+        If m_frmFan.IsDisposed = False Then m_frmFan.SetYRange(FanQueue.MinValue - 3.0, FanQueue.MaxValue + 3.0)
+    End Sub
+
 End Class
