@@ -18,7 +18,8 @@ export MONO_IOMAP=all
 export LANG=C.UTF-8
 
 log=$(mktemp)
-xvfb-run -a dotnet test tests/PMBus.Tests 2>&1 | tee "$log"
+# A random first display number keeps runs started side by side off each other's X server.
+xvfb-run -a -n $((100 + RANDOM % 800)) dotnet test tests/PMBus.Tests 2>&1 | tee "$log"
 rc=${PIPESTATUS[0]}
 
 # dotnet test ends each test run with e.g. "Failed!  - Failed:     1, Passed:     5, ...".
@@ -26,6 +27,7 @@ summary=$(awk '/(Passed|Failed)! +- +Failed:/ {
         gsub(/,/, ""); for (i = 1; i <= NF; i++) {
             if ($i == "Failed:") f += $(i + 1); if ($i == "Passed:") p += $(i + 1) }
         n++ }
+    /Test Run Aborted/ { f++ }
     END { if (n) printf "%d passed, %d failed\n", p, f }' "$log")
 rm -f "$log"
 if [ -z "$summary" ]; then

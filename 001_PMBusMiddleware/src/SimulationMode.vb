@@ -573,14 +573,19 @@ Public Class SimulationMode
 
                 ElseIf sID = "CLEAR_FAULT" Then
                     ' The unit clears its faults: the data bytes of every STATUS_ row in the
-                    ' selected section (up to the next PAGE or PHASE row) become 00, with a new CRC.
+                    ' selected section (up to the next PAGE or PHASE row), and the status bytes of
+                    ' GET_MODULE_STATUS (after its length byte, before its readings), become 00,
+                    ' with a new CRC.
                     For index As Integer = Me.GetCMDBeginIndex + 1 To Me.m_rows.Count - 1
-                        If Me.m_rows(index)(0) = "PAGE" Or Me.m_rows(index)(0) = "PHASE" Then Exit For
-                        If Me.m_rows(index)(0).StartsWith("STATUS_") Then
+                        Dim sName As String = Me.m_rows(index)(0)
+                        If sName = "PAGE" Or sName = "PHASE" Then Exit For
+                        If sName.StartsWith("STATUS_") Or sName = "GET_MODULE_STATUS" Then
                             Dim iLast As Integer = Me.m_rows(index).Length - 3
+                            Dim iFirstStatus As Integer = If(sName = "GET_MODULE_STATUS", 6, 5)
+                            Dim iLastStatus As Integer = If(sName = "GET_MODULE_STATUS", 14, iLast)
                             Dim acFrame(iLast - 1) As Byte
                             For val As Integer = 1 To iLast
-                                If val >= 5 Then Me.m_rows(index)(val) = "00"
+                                If val >= iFirstStatus And val <= iLastStatus Then Me.m_rows(index)(val) = "00"
                                 acFrame(val - 1) = Convert.ToByte(Me.m_rows(index)(val), 16)
                             Next
                             Dim acCrc As Byte() = BitConverter.GetBytes(ComputeCrc16(acFrame))

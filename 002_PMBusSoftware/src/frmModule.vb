@@ -252,7 +252,7 @@ Public Class frmModule
             Dim Coeff_M As Integer = m_refSlotOutput.GetCoefficientSet.GET_OT_FAULT_LIMIT.GetM
             Dim Coeff_B As Integer = m_refSlotOutput.GetCoefficientSet.GET_OT_FAULT_LIMIT.GetB
             Dim Coeff_R As Integer = m_refSlotOutput.GetCoefficientSet.GET_OT_FAULT_LIMIT.GetR
-            decValue = GlobalMethod.HandleCoefficientInverse(CSng(decCLNValue), Coeff_M, Coeff_B, Coeff_R, False)
+            decValue = GlobalMethod.HandleCoefficientInverse(CSng(decCLNValue), Coeff_M, Coeff_B, Coeff_R, True)
 
             Dim decHexNum As New Decimal(0)
             ' A negative raw temperature is stored as its 16-bit two's complement before writing.
@@ -278,7 +278,7 @@ Public Class frmModule
             Dim Coeff_M As Integer = m_refSlotOutput.GetCoefficientSet.GET_UT_FAULT_LIMIT.GetM
             Dim Coeff_B As Integer = m_refSlotOutput.GetCoefficientSet.GET_UT_FAULT_LIMIT.GetB
             Dim Coeff_R As Integer = m_refSlotOutput.GetCoefficientSet.GET_UT_FAULT_LIMIT.GetR
-            decValue = GlobalMethod.HandleCoefficientInverse(CSng(decCLNValue), Coeff_M, Coeff_B, Coeff_R, False)
+            decValue = GlobalMethod.HandleCoefficientInverse(CSng(decCLNValue), Coeff_M, Coeff_B, Coeff_R, True)
 
             Dim decHexNum As New Decimal(0)
             If decValue < CDec(0) Then
