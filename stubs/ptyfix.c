@@ -25,7 +25,9 @@
 #include <sys/ioctl.h>
 
 #define MAX_FD 4096
-static unsigned char serial_fd[MAX_FD];   /* pty fds whose modem lines were faked */
+/* pty fds whose modem lines were faked; poll checks again that the fd is still a pty, since an fd
+ * closed without going through close() here may come back as, say, the X server's socket. */
+static unsigned char serial_fd[MAX_FD];
 
 static int is_pty(int fd)
 {
@@ -70,7 +72,8 @@ int poll(struct pollfd *fds, nfds_t nfds, int timeout)
         real_poll = (int (*)(struct pollfd *, nfds_t, int))dlsym(RTLD_NEXT, "poll");
 
     if (nfds == 1 && fds[0].events == POLLIN && fds[0].fd >= 0 && fds[0].fd < MAX_FD
-        && serial_fd[fds[0].fd] && ioctl(fds[0].fd, FIONREAD, &pending) == 0 && pending == 0) {
+        && serial_fd[fds[0].fd] && is_pty(fds[0].fd)
+        && ioctl(fds[0].fd, FIONREAD, &pending) == 0 && pending == 0) {
         fds[0].revents = POLLIN;
         return 1;
     }
