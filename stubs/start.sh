@@ -25,4 +25,5 @@ bash "$root/stubs/com1.sh" "$run"
 mkdir -p /DEV && ln -sfn "$run/COM1" /DEV/TTYS0
 cd "$run"
 export MONO_IOMAP=all LANG=C.UTF-8 LD_PRELOAD="$root/stubs/ptyfix.so"
-exec mono "$exe"
+mono "$exe"
+kill "$(cat "$run/COM1.pid")" 2>/dev/null || true
