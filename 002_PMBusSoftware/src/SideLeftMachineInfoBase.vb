@@ -402,20 +402,20 @@ Public Class SideLeftMachineInfoBase
     ''' </summary>
     Private Sub ShowChart(ByVal frmChart As ParameterChart, ByVal sTitle As String, ByVal queue As MonitorValueQueue)
         frmChart.Text = sTitle
-        frmChart.ValueQueue = queue.GetValueQueue
-        frmChart.TimeQueue = queue.GetTimeQueue
-        frmChart.SetYRange(queue.MinValue - 3.0, queue.MaxValue + 3.0)
+        FeedChart(frmChart, queue)
 
         ParameterUpdateTimer.Start()
         frmChart.Show()
     End Sub
 
     Private Sub UpdateChart(ByVal frmChart As ParameterChart, ByVal queue As MonitorValueQueue)
-        If frmChart.Visible Then
-            frmChart.ValueQueue = queue.GetValueQueue
-            frmChart.TimeQueue = queue.GetTimeQueue
-            frmChart.SetYRange(queue.MinValue - 3.0, queue.MaxValue + 3.0)
-        End If
+        If frmChart.Visible Then FeedChart(frmChart, queue)
+    End Sub
+
+    Private Sub FeedChart(ByVal frmChart As ParameterChart, ByVal queue As MonitorValueQueue)
+        frmChart.ValueQueue = queue.GetValueQueue
+        frmChart.TimeQueue = queue.GetTimeQueue
+        frmChart.SetYRange(queue.MinValue - 3.0, queue.MaxValue + 3.0)
     End Sub
 
     Private Sub lbREAD_VIN_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lbREAD_VIN.Click

@@ -84,28 +84,19 @@ Public Class ConnectMonitorTests
     End Sub
 
 #Region "helpers"
-    Private Shared Function Find(Of T As Control)(ByVal root As Control) As List(Of T)
-        Dim found As New List(Of T)
-        For Each c As Control In root.Controls
-            If TypeOf c Is T Then found.Add(DirectCast(c, T))
-            found.AddRange(Find(Of T)(c))
-        Next
-        Return found
-    End Function
-
     Private Shared Function Layout(ByVal main As frmMain) As MachineKindBase
-        Return Find(Of MachineKindBase)(main).Single()
+        Return UnitHarness.Find(Of MachineKindBase)(main).Single()
     End Function
 
     Private Shared Function LeftPanel(ByVal main As frmMain) As SideLeftMachineInfoBase
-        Return Find(Of SideLeftMachineInfoBase)(main).Single()
+        Return UnitHarness.Find(Of SideLeftMachineInfoBase)(main).Single()
     End Function
 
     ''' <summary>
     ''' The output cells by slot, "slot-output" for the two outputs of a code-3 module.
     ''' </summary>
     Private Shared Function Cells(ByVal main As frmMain) As Dictionary(Of String, OutputBase)
-        Return Find(Of OutputBase)(main).ToDictionary(
+        Return UnitHarness.Find(Of OutputBase)(main).ToDictionary(
             Function(o) If(TypeOf o.Parent Is SlotOutputN, o.GetSlotNo & "-" & o.GetOutputNo, CStr(o.GetSlotNo)))
     End Function
 
@@ -114,7 +105,7 @@ Public Class ConnectMonitorTests
     ''' </summary>
     Private Shared Function Alarms(ByVal main As frmMain) As String
         Dim table As TableLayoutPanel = LeftPanel(main).TableLayoutPanelAlarm
-        Return String.Join(", ", Find(Of ChannelStatusX)(table).
+        Return String.Join(", ", UnitHarness.Find(Of ChannelStatusX)(table).
             OrderBy(Function(c) table.GetPositionFromControl(c).Row).ThenBy(Function(c) table.GetPositionFromControl(c).Column).
             Select(Function(c) c.lbChannelOutputNo.Text & "=" & c.lnklbSTATUS_WORD.Text))
     End Function
@@ -308,7 +299,7 @@ Public Class ConnectMonitorTests
         Assert.False(g_GW.m_bIsComPortOpen)
         Assert.Equal("STATUS : DISCONNECTED", main.lbTsStatus.Text)
         Assert.True(main.btnConn.Enabled)
-        Assert.Empty(Find(Of MachineKindBase)(main))
+        Assert.Empty(UnitHarness.Find(Of MachineKindBase)(main))
     End Sub
 
     ' Job 2: without the model's command list only MFR_MODEL and the adapter commands are in use, so

@@ -34,18 +34,6 @@ Public Class DialogTests
 #Region "Clicks and dialogs"
 
     ''' <summary>
-    ''' Every control of type T inside root, in layout order.
-    ''' </summary>
-    Private Shared Function Find(Of T As Control)(ByVal root As Control) As List(Of T)
-        Dim found As New List(Of T)
-        For Each c As Control In root.Controls
-            If TypeOf c Is T Then found.Add(DirectCast(c, T))
-            found.AddRange(Find(Of T)(c))
-        Next
-        Return found
-    End Function
-
-    ''' <summary>
     ''' A click on a visible, enabled label: its Click event, as the mouse raises it.
     ''' </summary>
     Private Shared Sub ClickLabel(ByVal label As Label)
@@ -126,7 +114,7 @@ Public Class DialogTests
     End Function
 
     Private Shared Function Cell(ByVal main As frmMain, ByVal iSlot As Integer, Optional ByVal iOutput As Integer = 1) As OutputBase
-        Return Find(Of OutputBase)(main).Single(Function(c) c.GetSlotNo = iSlot AndAlso c.GetOutputNo = iOutput)
+        Return UnitHarness.Find(Of OutputBase)(main).Single(Function(c) c.GetSlotNo = iSlot AndAlso c.GetOutputNo = iOutput)
     End Function
 
     ''' <summary>
@@ -143,7 +131,7 @@ Public Class DialogTests
     End Function
 
     Private Shared Function AlarmRow(ByVal main As frmMain, ByVal sShown As String) As ChannelStatusX
-        Return Find(Of ChannelStatusX)(main).Single(Function(r) r.lbChannelOutputNo.Text = sShown)
+        Return UnitHarness.Find(Of ChannelStatusX)(main).Single(Function(r) r.lbChannelOutputNo.Text = sShown)
     End Function
 
     Private Shared Function OpenChart(ByVal sTitle As String) As ParameterChart
@@ -548,7 +536,7 @@ Public Class DialogTests
     <Fact>
     Public Sub LeftPanelLabelsOpenChartsThatFollowThePolls()
         Dim main As frmMain = UnitHarness.Connect(m_h, "multi")
-        Dim side As SideLeftMachineInfoBase = Find(Of SideLeftMachineInfoBase)(main).Single()
+        Dim side As SideLeftMachineInfoBase = UnitHarness.Find(Of SideLeftMachineInfoBase)(main).Single()
         Dim charts = {(side.lbREAD_VIN, " Input Voltage", 230.1),
                       (side.lbREAD_POUT, " Output Power", 496.0),
                       (side.lbREAD_TEMPERATURE_1, " Temperature", 31.7),
@@ -589,7 +577,7 @@ Public Class DialogTests
         Dim pfc As FormPFC = Application.OpenForms.OfType(Of FormPFC)().Single()
         Assert.True(pfc.Visible)
         Assert.False(main.Enabled)
-        Dim output As SlotOutputPFC = Find(Of SlotOutputPFC)(pfc).Single()
+        Dim output As SlotOutputPFC = UnitHarness.Find(Of SlotOutputPFC)(pfc).Single()
         Assert.Equal({"FRONT END 1", "395.00V", "1.35A", "31.70ºC"}, {output.lbMODULE_NAME.Text, output.lbREAD_VOUT_DC.Text, output.lbREAD_IOUT_DC.Text, output.lbREAD_TEMPERATURE_1_DC.Text})
 
         Using w As New DialogWatcher()

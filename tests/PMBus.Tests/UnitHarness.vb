@@ -98,4 +98,16 @@ Friend NotInheritable Class UnitHarness
         Return main
     End Function
 
+    ''' <summary>
+    ''' Every control of type T inside root, in layout order.
+    ''' </summary>
+    Public Shared Function Find(Of T As System.Windows.Forms.Control)(ByVal root As System.Windows.Forms.Control) As List(Of T)
+        Dim found As New List(Of T)
+        For Each c As System.Windows.Forms.Control In root.Controls
+            If TypeOf c Is T Then found.Add(DirectCast(c, T))
+            found.AddRange(Find(Of T)(c))
+        Next
+        Return found
+    End Function
+
 End Class
