@@ -17,10 +17,27 @@ export LD_PRELOAD="$root/stubs/ptyfix.so"
 export MONO_IOMAP=all
 export LANG=C.UTF-8
 
-log=$(mktemp)
-# A random first display number keeps runs started side by side off each other's X server.
-xvfb-run -a -n $((100 + RANDOM % 800)) dotnet test tests/PMBus.Tests 2>&1 | tee "$log"
+# A virtual X display of the run's own: Xvfb takes the first free display number and writes it
+# to fd 3 once it accepts connections (no xauth: a server started without -auth lets local
+# clients in). If it can't start or ends early, its own messages are printed.
+log=$(mktemp); xlog=$(mktemp); dfile=$(mktemp)
+Xvfb -displayfd 3 -screen 0 1600x1200x24 -nolisten tcp 3>"$dfile" >"$xlog" 2>&1 &
+xpid=$!
+trap 'kill "$xpid" 2>/dev/null; rm -f "$log" "$xlog" "$dfile"' EXIT
+for _ in $(seq 300); do
+    [ -s "$dfile" ] && break
+    kill -0 "$xpid" 2>/dev/null || break
+    sleep 0.1
+done
+if [ ! -s "$dfile" ]; then
+    echo "Xvfb did not start:"; cat "$xlog"
+    echo "0 passed, 0 failed"; exit 1
+fi
+export DISPLAY=":$(head -n 1 "$dfile")"
+unset XAUTHORITY
+dotnet test tests/PMBus.Tests 2>&1 | tee "$log"
 rc=${PIPESTATUS[0]}
+kill -0 "$xpid" 2>/dev/null || { echo "Xvfb ended during the tests:"; cat "$xlog"; }
 
 # dotnet test ends each test run with e.g. "Failed!  - Failed:     1, Passed:     5, ...".
 summary=$(awk '/(Passed|Failed)! +- +Failed:/ {
@@ -29,7 +46,6 @@ summary=$(awk '/(Passed|Failed)! +- +Failed:/ {
         n++ }
     /Test Run Aborted/ { f++ }
     END { if (n) printf "%d passed, %d failed\n", p, f }' "$log")
-rm -f "$log"
 if [ -z "$summary" ]; then
     echo "no test summary from dotnet test (build failed?)"
     summary="0 passed, 0 failed"
