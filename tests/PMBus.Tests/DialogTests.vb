@@ -505,31 +505,36 @@ Public Class DialogTests
         Return chart.ValueQueue.Cast(Of Double)().Where(Function(v) v <> -99.9).ToList()
     End Function
 
+    ''' <summary>
+    ''' Clicks each label: its chart opens holding only the shown value, with no message. Then the
+    ''' first chart takes a new reading on a later poll.
+    ''' </summary>
+    Private Shared Sub AssertLabelsOpenChartsThatFollowThePolls(ByVal charts As (Label As Label, Title As String, Value As Double)())
+        Using w As New DialogWatcher()
+            For Each c In charts
+                ClickLabel(c.Label)
+                Dim chart As ParameterChart = OpenChart(c.Title)
+                Assert.NotEmpty(Readings(chart))
+                Assert.All(Readings(chart), Sub(v) Assert.Equal(c.Value, v))
+            Next
+            Assert.Empty(w.Shown)
+        End Using
+
+        Dim first As ParameterChart = OpenChart(charts(0).Title)
+        Dim n As Integer = Readings(first).Count
+        RunUntil(Function() Readings(first).Count > n)
+        Assert.True(Readings(first).Count > n)
+    End Sub
+
     ' Job 4: the output's V, I and T labels and the single slot's fan label.
     <Fact>
     Public Sub OutputAndFanLabelsOpenChartsOfTheRecentValues()
         Dim main As frmMain = UnitHarness.Connect(m_h, "single")
         Dim output As SlotOutputSingle = DirectCast(Cell(main, 1), SlotOutputSingle)
-        Dim charts = {(output.lbREAD_VOUT_DC, " Vout - Channel 1 Output 1", 12.0),
-                      (output.lbREAD_IOUT_DC, " Iout - Channel 1 Output 1", 5.23),
-                      (output.lbREAD_TEMPERATURE_1_DC, " Temperature - Channel 1 Output 1", 35.2),
-                      (output.lbREAD_FAN_SPEED_1, " Fan Speed", 8400.0)}
-
-        Using w As New DialogWatcher()
-            For Each c In charts
-                ClickLabel(c.Item1)
-                Dim chart As ParameterChart = OpenChart(c.Item2)
-                Assert.NotEmpty(Readings(chart))
-                Assert.All(Readings(chart), Sub(v) Assert.Equal(c.Item3, v))
-            Next
-            Assert.Empty(w.Shown)
-        End Using
-
-        ' An open output chart follows the polls.
-        Dim vout As ParameterChart = OpenChart(" Vout - Channel 1 Output 1")
-        Dim n As Integer = Readings(vout).Count
-        RunUntil(Function() Readings(vout).Count > n)
-        Assert.True(Readings(vout).Count > n)
+        AssertLabelsOpenChartsThatFollowThePolls({(output.lbREAD_VOUT_DC, " Vout - Channel 1 Output 1", 12.0),
+                                                  (output.lbREAD_IOUT_DC, " Iout - Channel 1 Output 1", 5.23),
+                                                  (output.lbREAD_TEMPERATURE_1_DC, " Temperature - Channel 1 Output 1", 35.2),
+                                                  (output.lbREAD_FAN_SPEED_1, " Fan Speed", 8400.0)})
     End Sub
 
     ' Job 4: the left panel's linked labels (image layout).
@@ -537,26 +542,11 @@ Public Class DialogTests
     Public Sub LeftPanelLabelsOpenChartsThatFollowThePolls()
         Dim main As frmMain = UnitHarness.Connect(m_h, "multi")
         Dim side As SideLeftMachineInfoBase = UnitHarness.Find(Of SideLeftMachineInfoBase)(main).Single()
-        Dim charts = {(side.lbREAD_VIN, " Input Voltage", 230.1),
-                      (side.lbREAD_POUT, " Output Power", 496.0),
-                      (side.lbREAD_TEMPERATURE_1, " Temperature", 31.7),
-                      (side.lbREAD_FAN_SPEED_1, " Fan Speed 1", 9600.0),
-                      (side.lbREAD_FAN_SPEED_2, " Fan Speed 2", 9450.0)}
-
-        Using w As New DialogWatcher()
-            For Each c In charts
-                ClickLabel(c.Item1)
-                Dim chart As ParameterChart = OpenChart(c.Item2)
-                Assert.NotEmpty(Readings(chart))
-                Assert.All(Readings(chart), Sub(v) Assert.Equal(c.Item3, v))
-            Next
-            Assert.Empty(w.Shown)
-        End Using
-
-        Dim vin As ParameterChart = OpenChart(" Input Voltage")
-        Dim n As Integer = Readings(vin).Count
-        RunUntil(Function() Readings(vin).Count > n)
-        Assert.True(Readings(vin).Count > n)
+        AssertLabelsOpenChartsThatFollowThePolls({(side.lbREAD_VIN, " Input Voltage", 230.1),
+                                                  (side.lbREAD_POUT, " Output Power", 496.0),
+                                                  (side.lbREAD_TEMPERATURE_1, " Temperature", 31.7),
+                                                  (side.lbREAD_FAN_SPEED_1, " Fan Speed 1", 9600.0),
+                                                  (side.lbREAD_FAN_SPEED_2, " Fan Speed 2", 9450.0)})
     End Sub
 
 #End Region

@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Threading
 Imports PMBus_Middleware
 Imports Xunit
 
@@ -32,14 +31,7 @@ Public Class MiddlewareTests
             File.Copy(sFile, Path.Combine(m_sDir, Path.GetFileName(sFile)))
         Next
 
-        ' -T 120 ends socat after two idle minutes, should a crashed run leave it behind.
-        Dim info As New ProcessStartInfo("socat", $"-T 120 pty,raw,echo=0,link={m_sDir}/COM1 pty,raw,echo=0,link={m_sDir}/COM1.peer")
-        info.UseShellExecute = False
-        m_socat = Process.Start(info)
-        For i As Integer = 1 To 100
-            If File.Exists(Path.Combine(m_sDir, "COM1")) Then Exit For
-            Thread.Sleep(50)
-        Next
+        m_socat = ProgramHarness.StartPort(m_sDir)
 
         Environment.CurrentDirectory = m_sDir
         ' ManageMode only ever sets the flags, so a fresh C_IO starts from cleared ones.

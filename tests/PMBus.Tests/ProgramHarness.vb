@@ -38,19 +38,25 @@ Friend NotInheritable Class ProgramHarness
         File.WriteAllLines(Path.Combine(Folder, sName), sLines)
     End Sub
 
-    ''' <summary>
-    ''' Makes the port COM1 in the working folder: one end of a socat pty pair (the other end is
-    ''' COM1.peer). Mono opens it with stubs/ptyfix.so preloaded, as tests/run.sh does.
-    ''' </summary>
     Public Sub MakePort()
-        Dim info As New ProcessStartInfo("socat", $"-T 120 pty,raw,echo=0,link={Folder}/COM1 pty,raw,echo=0,link={Folder}/COM1.peer")
+        m_socat = StartPort(Folder)
+    End Sub
+
+    ''' <summary>
+    ''' Makes the port COM1 in sFolder: one end of a socat pty pair (the other end is COM1.peer).
+    ''' Mono opens it with stubs/ptyfix.so preloaded, as tests/run.sh does. -T 120 ends socat after
+    ''' two idle minutes, should a crashed run leave it behind.
+    ''' </summary>
+    Public Shared Function StartPort(ByVal sFolder As String) As Process
+        Dim info As New ProcessStartInfo("socat", $"-T 120 pty,raw,echo=0,link={sFolder}/COM1 pty,raw,echo=0,link={sFolder}/COM1.peer")
         info.UseShellExecute = False
-        m_socat = Process.Start(info)
+        Dim socat As Process = Process.Start(info)
         For i As Integer = 1 To 100
-            If File.Exists(Path.Combine(Folder, "COM1")) Then Exit For
+            If File.Exists(Path.Combine(sFolder, "COM1")) Then Exit For
             Thread.Sleep(50)
         Next
-    End Sub
+        Return socat
+    End Function
 
     ''' <summary>
     ''' Clicks a Button or ToolStripItem as the user would, then lets queued window messages run.
