@@ -20,10 +20,10 @@ for f in "$root"/stubs/units/*.jpg; do
   cp "$f" "$run/.\\$(basename "$f")"      # libgdiplus opens Image.FromFile(".\x.jpg") literally
 done
 bash "$root/stubs/com1.sh" "$run"
+trap 'kill "$(cat "$run/COM1.pid")" 2>/dev/null || true' EXIT   # the port ends however the program does
 # Mono lists only /dev/ttyS* (and the box takes no typing) and the program upper-cases the name it
 # opens: the preselected /dev/ttyS0 is opened as /DEV/TTYS0, which is pointed at the simulated port.
 mkdir -p /DEV && ln -sfn "$run/COM1" /DEV/TTYS0
 cd "$run"
 export MONO_IOMAP=all LANG=C.UTF-8 LD_PRELOAD="$root/stubs/ptyfix.so"
 mono "$exe"
-kill "$(cat "$run/COM1.pid")" 2>/dev/null || true

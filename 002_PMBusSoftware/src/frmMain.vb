@@ -50,6 +50,25 @@ Public Class frmMain
     End Sub
 
 
+    Private Sub frmMain_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
+        ' Closing while connected goes through Disconnect, so a pass still running stops as it does
+        ' there and does not restart the timer on a new default instance. Such a pass pumps
+        ' messages (Application.DoEvents) and would also take the quit message that ends the
+        ' program, so the window then closes once the program is idle again.
+        If (btnDisConn.Enabled) Then
+            btnDisConn_Click(sender, e)
+            If (bIsDeviceSearching) Then
+                e.Cancel = True
+                AddHandler Application.Idle, AddressOf CloseWhenIdle
+            End If
+        End If
+    End Sub
+
+    Private Sub CloseWhenIdle(ByVal sender As Object, ByVal e As EventArgs)
+        RemoveHandler Application.Idle, AddressOf CloseWhenIdle
+        Close()
+    End Sub
+
     Private Sub InitAdapterAddrMode()
 
         cbAddrMode.Items.Add("GPIO Mode")

@@ -233,8 +233,8 @@ Public Class frmModule
                 Dim Coeff_B As Integer = m_refSlotOutput.GetCoefficientSet.GET_VOUT_OV_FAULT_LIMIT.GetB
                 Dim Coeff_R As Integer = m_refSlotOutput.GetCoefficientSet.GET_VOUT_OV_FAULT_LIMIT.GetR
                 ' The displayed value is turned back into the raw register value with this field's
-                ' M, B and R coefficients. It passes through Single on the way, and the False flag
-                ' is passed unchanged to every field here.
+                ' M, B and R coefficients. It passes through Single on the way. The flag is False for
+                ' every field here except OT and UT, whose limits may be negative.
                 decValue = GlobalMethod.HandleCoefficientInverse(CSng(decCLNValue), Coeff_M, Coeff_B, Coeff_R, False)
 
                 is_retry_ok = set_cmd_set.VOUT_OV_FAULT_LIMIT_W(decValue)

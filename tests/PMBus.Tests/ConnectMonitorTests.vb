@@ -396,4 +396,34 @@ Public Class ConnectMonitorTests
         AssertIdentity(main, f, "SIMU-S01", "R01")
     End Sub
 
+    ' Closing the main window while a pass runs ends the program's message loop (run here as
+    ' My.Application runs it) as closing after Disconnect does: nothing throws, the port is closed and
+    ' the closed window's default instance is not made anew (its timer would tick with no layout).
+    <Fact>
+    Public Sub ClosingWhileAPassRunsEndsTheProgram()
+        Dim main As frmMain = UnitHarness.Connect(m_h, "single")
+        Using w As New DialogWatcher(), closer As New System.Windows.Forms.Timer With {.Interval = 1}, limit As New System.Windows.Forms.Timer With {.Interval = 15000}
+            ' As the user's click does, the close comes as a message, which the pass's own pump handles.
+            Dim close As New MethodInvoker(Sub()
+                                               If GlobalData.bIsDeviceSearching Then main.Close() Else closer.Start()
+                                           End Sub)
+            AddHandler closer.Tick, Sub()
+                                        If GlobalData.bIsDeviceSearching Then
+                                            closer.Stop()
+                                            main.BeginInvoke(close)
+                                        End If
+                                    End Sub
+            AddHandler limit.Tick, Sub() Throw New TimeoutException("The program did not end.")
+            ' Once the window is closed no timer of the test may wake the loop, as none would wake the program's.
+            AddHandler main.FormClosed, Sub() w.Dispose()
+            closer.Start()
+            limit.Start()
+            Application.Run(New ApplicationContext(main))
+            Assert.Empty(w.Shown)
+        End Using
+        Assert.True(main.IsDisposed)
+        Assert.Same(main, PMBus_Software.My.MyProject.Forms.m_frmMain)
+        Assert.False(g_GW.m_bIsComPortOpen)
+    End Sub
+
 End Class

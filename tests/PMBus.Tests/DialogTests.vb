@@ -398,6 +398,7 @@ Public Class DialogTests
                                      End Sub)
             ClickLabel(output.lbSetting_DC)
             Rethrow()
+            Assert.IsType(Of frmSetting)(w.Only.Form)
         End Using
     End Sub
 
@@ -491,6 +492,7 @@ Public Class DialogTests
                                     End Sub)
             ClickLink(DirectCast(Cell(main, 5), OutputMulti).linklbModule)
             Rethrow()
+            Assert.IsType(Of frmModule)(w.Only.Form)
         End Using
     End Sub
 
@@ -506,8 +508,8 @@ Public Class DialogTests
     End Function
 
     ''' <summary>
-    ''' Clicks each label: its chart opens holding only the shown value, with no message. Then the
-    ''' first chart takes a new reading on a later poll.
+    ''' Clicks each label: its chart opens holding only the shown value, with no message. Then each
+    ''' chart takes a new reading on a later poll.
     ''' </summary>
     Private Shared Sub AssertLabelsOpenChartsThatFollowThePolls(ByVal charts As (Label As Label, Title As String, Value As Double)())
         Using w As New DialogWatcher()
@@ -520,10 +522,10 @@ Public Class DialogTests
             Assert.Empty(w.Shown)
         End Using
 
-        Dim first As ParameterChart = OpenChart(charts(0).Title)
-        Dim n As Integer = Readings(first).Count
-        RunUntil(Function() Readings(first).Count > n)
-        Assert.True(Readings(first).Count > n)
+        Dim opened As List(Of ParameterChart) = charts.Select(Function(c) OpenChart(c.Title)).ToList()
+        Dim counts As List(Of Integer) = opened.Select(Function(c) Readings(c).Count).ToList()
+        RunUntil(Function() opened.Select(Function(c, i) Readings(c).Count > counts(i)).All(Function(b) b))
+        Assert.All(opened, Sub(c) Assert.True(Readings(c).Count > counts(opened.IndexOf(c)), c.Text))
     End Sub
 
     ' Job 4: the output's V, I and T labels and the single slot's fan label.
