@@ -90,8 +90,11 @@ Public Class C_IO
                 End If
             End If
         Next
-        ' The result comes from the ACK state left after the last pass, not from any single pass.
-        If (m_bACKIsReceived = False) Then
+        ' Unless the last send failed, the result comes from the ACK state left after the last
+        ' pass, not from any single pass.
+        If intResult <> 0 Then
+            ' The send's own error code is returned as it is.
+        ElseIf (m_bACKIsReceived = False) Then
             intResult = PMBus_Middleware.IO_ERROR_CODE.ACK_No_Respond
         ElseIf (m_bCheckCRC(acACKReceived) = False) Then
             intResult = PMBus_Middleware.IO_ERROR_CODE.ACK_CRC_Error

@@ -102,11 +102,14 @@ Public Class MiddlewareTests
         Assert.Equal(1200D, decRead(1))
     End Sub
 
-    ' Job 3
+    ' Job 3: also when no reply has come since the program started.
     <Fact>
     Public Sub ClosedPortGivesComPortIsClosed()
         Dim io As C_IO = OpenIO("READ_VOUT")
         Dim decVoltage As Decimal
+        io.Delta_TED_CloseComPort()
+        Assert.Equal("READ_VOUT" & vbCrLf & "Error : Com Port Is Closed.", io.MEG2K1X1Function.READ_VOUT(&H57, &H80, &H3, decVoltage, False, False))
+        io.Delta_TED_OpenComPort()
         Assert.Equal("", io.MEG2K1X1Function.READ_VOUT(&H57, &H80, &H3, decVoltage, False, False))
         io.Delta_TED_CloseComPort()
 
