@@ -24,15 +24,16 @@ Public Class ManageMode
 
             If File.Exists(m_fileName) = False Then Return False
 
-            Dim parser As TextFieldParser = My.Computer.FileSystem.OpenTextFieldParser(m_fileName)
-            parser.SetDelimiters(",")
-            ' This first record is never added to m_rows, so a setting on the first line is
-            ' ignored.
-            Dim currentRow As String() = parser.ReadFields()
+            Using parser As TextFieldParser = My.Computer.FileSystem.OpenTextFieldParser(m_fileName)
+                parser.SetDelimiters(",")
+                ' This first record is never added to m_rows, so a setting on the first line is
+                ' ignored.
+                Dim currentRow As String() = parser.ReadFields()
 
-            While Not parser.EndOfData
-                m_rows.Add(parser.ReadFields())
-            End While
+                While Not parser.EndOfData
+                    m_rows.Add(parser.ReadFields())
+                End While
+            End Using
 
             For i As Integer = 0 To m_rows.Count - 1 Step 1
                 For j As Integer = 0 To m_rows(i).Length - 1 Step 1
@@ -57,7 +58,8 @@ Public Class ManageMode
     Private Sub SetTestData()
 
         For i As Integer = 0 To m_rows.Count - 1 Step 1
-            ' Each row needs at least two fields. A flag is only ever set, never cleared.
+            ' A row with fewer than two fields is skipped. A flag is only ever set, never cleared.
+            If m_rows(i).Length < 2 Then Continue For
             If m_rows(i)(0) = "TESTMONITORMODE" And m_rows(i)(1) = "1" Then
                 IS_MONITOR_MODE = True
             ElseIf m_rows(i)(0) = "TESTSIMULATIONMODE" And m_rows(i)(1) = "1" Then

@@ -159,10 +159,10 @@ Public Class MiddlewareTests
         Assert.Equal("PSU-TEST-01", sModel)
     End Sub
 
-    ' Job 4
+    ' Job 4. A settings row without a value is skipped.
     <Fact>
     Public Sub MonitorModeAppendsSentAndReceivedFrames()
-        File.WriteAllText(Path.Combine(m_sDir, "TestManageMode.txt"), "MODE,VALUE" & vbCrLf & "TestMonitorMode,1" & vbCrLf & "TestSimulationMode,1" & vbCrLf)
+        File.WriteAllText(Path.Combine(m_sDir, "TestManageMode.txt"), "MODE,VALUE" & vbCrLf & "TestDeveloperMode" & vbCrLf & "TestMonitorMode,1" & vbCrLf & "TestSimulationMode,1" & vbCrLf)
         Dim io As C_IO = OpenIO("READ_VOUT")
         Dim decVoltage As Decimal
 
