@@ -45,8 +45,7 @@ Public Class MonitorMode
 
         Catch ex As Exception
             MsgBox(" Write Test Data " & ex.Message.ToString(), MsgBoxStyle.Exclamation)
-            ' Any write failure shows a message and ends the process with exit code 0.
-            System.Environment.Exit(0)
+            ' Any write failure shows a message; the line is dropped and the process keeps running.
         End Try
 
     End Sub
