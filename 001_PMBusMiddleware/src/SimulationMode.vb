@@ -46,6 +46,7 @@ Public Class SimulationMode
 
                 m_rows.Add(parser.ReadFields())
             End While
+            parser.Close()
 
             For i As Integer = 0 To m_rows.Count - 1
                 For j As Integer = 0 To m_rows(i).Length - 1
