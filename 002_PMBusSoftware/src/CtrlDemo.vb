@@ -122,8 +122,8 @@ Public Class CtrlDemo
         GlobalMethod.SwitchOutFromNewPage()
         GlobalMethod.SwitchBackOriginalPageIfExist()
 
-        ' This is the only place m_isUsed is cleared, so RealTimeUpdate keeps returning -1 until
-        ' the pending write has run.
+        ' While a write is pending, m_isUsed is cleared only here, so RealTimeUpdate keeps
+        ' returning -1 until the pending write has run.
         m_isUsed = False
     End Sub
 
@@ -381,10 +381,18 @@ Public Class CtrlDemo
     '=============================Event START=============================
     'pbControl
     Private Sub pbControl_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pbControl.MouseDown
-        ' Marks the slider as in use, which blocks polling until the write timer fires.
+        ' Marks the slider as in use, which blocks polling until the write timer fires or the knob
+        ' is released with no write pending.
         m_isUsed = True
         m_mouseDownX = e.X
         m_ableMove = True
+    End Sub
+
+    Private Sub pbControl_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pbControl.MouseUp
+        ' A press that scheduled no write leaves nothing pending, so polling may resume.
+        If Not TimerWrite.Enabled Then
+            m_isUsed = False
+        End If
     End Sub
 
     Private Sub pbControl_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles pbControl.MouseMove
