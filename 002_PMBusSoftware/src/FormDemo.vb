@@ -249,9 +249,10 @@ Public Class FormDemo
     'using time to realise multi thread function.
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TimerScan.Tick
         ' Stopped so ticks can't pile up during a long update. When m_isUpdate is set, the update
-        ' already running restarts the timer.
+        ' already running restarts the timer. Once the form is hidden, an update that ran under the
+        ' close has restarted it, and this tick leaves it stopped.
         TimerScan.Stop()
-        If m_isUpdate Then
+        If m_isUpdate Or Not Me.Visible Then
             Exit Sub
         Else
             Dim thisinfo As InfoModel = DirectCast(GlobalData.listInfoModel(GlobalMethod.GetModelNameSelectedIndex), InfoModel)     'get information of selected model information object
