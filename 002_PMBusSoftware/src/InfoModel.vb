@@ -230,9 +230,9 @@ Public Class InfoModel
         m_iRightDownModuleAmount = iModuleNo - 1              'Get Right Down Module Amount
 
         ' A module that starts at slot 8 or below counts as right-down even if it runs past slot
-        ' 8. The right-up pass still starts at slot 9.
+        ' 8. The right-up pass starts at the first slot after it.
         If Me.GetSlotAmount > 9 Then
-            j = 9
+            j = iSlotNo
             endSlot = Me.GetSlotAmount
             For iSlotNo = j To endSlot
                 iOccupySlot = CType(alModuleOccupySlot.Item(iModuleNo - 1), Integer)
@@ -275,7 +275,7 @@ Public Class InfoModel
                 Else
                     ' A piece shorter than two characters throws ArgumentOutOfRangeException,
                     ' which is caught below.
-                    sCode = s.Substring(1, 1)
+                    sCode = s.Substring(1, 1).ToUpper()
                     If Me.IsLegalVoltageCode(sCode) Then                           'Voltage code
                         iCurrentCode = 3
                     ElseIf Me.IsLegalCurrentCode(sCode) Then                       'Current code
@@ -364,7 +364,7 @@ Public Class InfoModel
             ' Pieces are two characters joined by "-", so N pieces make 3N-1 characters. E.g.
             ' "A1-B3-NU" is 8 long, and (8+1)/3 gives 3 pieces.
             Dim doubleTmp As Double = (sPostfixCode.Length() + 1) / 3
-            Dim iPostfixNumber As Integer = Math.Floor(doubleTmp)
+            Dim iPostfixNumber As Integer = Math.Ceiling(doubleTmp)
             'Step1.Ensure the legality connected symbol (-)
             Dim iPos As Integer = 0
             ' Separators sit at indexes 2, 5, 8 and so on, one fewer than the number of pieces.

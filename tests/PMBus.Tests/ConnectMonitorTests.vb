@@ -284,18 +284,20 @@ Public Class ConnectMonitorTests
         Assert.Equal("PFC=OK, 1=OK, 4-1=OK, 4-2=Overvoltage, 5=Overload", Alarms(main))
     End Sub
 
-    ' Job 2: a model name without the space-separated parts gives no slot amount.
-    <Fact>
-    Public Sub ConnectRefusesAModelNameWithoutSlotAmount()
+    ' Job 2: a model name without the space-separated parts, or whose module codes end in a
+    ' separator, gives no slot amount.
+    <Theory>
+    <InlineData("SIMU-S01", "")>
+    <InlineData("SIMU-M5A5 A2-BC-A1- R02", "INCORRECT MODEL NAME FORMAT")>
+    Public Sub ConnectRefusesAModelNameWithoutSlotAmount(ByVal sModel As String, ByVal sFormatError As String)
         UnitHarness.Prepare(m_h, "single")
-        Dim sModel As String = "SIMU-S01"
         SetRow("MFR_MODEL", {CByte(sModel.Length)}.Concat(Encoding.ASCII.GetBytes(StrReverse(sModel))).ToArray())
         Dim main As frmMain = UnitHarness.Start(m_h)
 
         Dim shown As List(Of ShownDialog) = UnitHarness.ClickConnect(main)
 
-        Assert.Equal("INCORRECT SLOT AMOUNT", shown.Single().Text)
-        Assert.Equal("Error!", shown.Single().Caption)
+        Assert.Equal({sFormatError, "INCORRECT SLOT AMOUNT"}.Where(Function(t) t <> ""), shown.Select(Function(d) d.Text))
+        Assert.All(shown, Sub(d) Assert.Equal("Error!", d.Caption))
         Assert.False(g_GW.m_bIsComPortOpen)
         Assert.Equal("STATUS : DISCONNECTED", main.lbTsStatus.Text)
         Assert.True(main.btnConn.Enabled)
