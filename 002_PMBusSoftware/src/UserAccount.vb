@@ -101,6 +101,7 @@ Public Class UserAccount
             While Not parser_Config.EndOfData
                 Call rows02.Add(parser_Config.ReadFields())
             End While
+            Call parser_Config.Close()
 
             Dim current_field As String = String.Empty
             Dim tmp__Delimiter As String = tmp__Util0.RunEnc(delimiter)
