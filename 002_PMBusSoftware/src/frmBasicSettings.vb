@@ -2,13 +2,15 @@ Public Class frmBasicSettings
 
     ''' <summary>
     ''' Sends the output limits one at a time in a fixed order. A failed step is reported and the
-    ''' next one still runs, except for the connection case below.
+    ''' next one still runs, except for the connection case below. A limit that is not a number is
+    ''' reported and ends the sends there.
     ''' </summary>
     Private Sub btnSend_OutputThreshold_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSend_OutputThreshold.Click
         ' Disabling the group keeps the button from being clicked again while the sends are in
         ' progress.
         gbOutputThresholds.Enabled = False
         Dim sRes As String
+        Try
 
         ' This implicit conversion uses the current culture, and empty or non-numeric text throws
         ' InvalidCastException.
@@ -49,6 +51,7 @@ Public Class frmBasicSettings
                                     Convert.ToByte("02", 16), _
                                     VOUT_OV_FAULT_LIMIT)
         If (sRes <> "") Then
+            MsgBox("Error :" & sRes, MsgBoxStyle.OkOnly, "Management System")
         Else
 
         End If
@@ -97,6 +100,9 @@ Public Class frmBasicSettings
 
         End If
 
+        Catch ex As InvalidCastException
+            MsgBox("Error :" & ex.Message, MsgBoxStyle.OkOnly, "Management System")
+        End Try
         gbOutputThresholds.Enabled = True
     End Sub
 
