@@ -59,6 +59,7 @@ Partial Public Class frmDeveloper
 		Dim ack() As Byte
 		gbManCmd.Enabled = False
 
+		Try
 		' The lock serializes use of g_GW with other callers of g_C_LockCommand. The GoTo leaves
 		' through End SyncLock so the group box is re-enabled after the lock is released.
 		SyncLock g_C_LockCommand
@@ -72,8 +73,8 @@ Partial Public Class frmDeveloper
 			If tbAddr.Text = "" Then
 				MsgBox("Address is empty.")
 				gbManCmd.Enabled = True
-				' Exit Sub inside SyncLock still releases the lock. The group box must be
-				' re-enabled here because the line after End SyncLock is skipped.
+				' Exit Sub inside SyncLock still releases the lock. The Finally block also
+				' re-enables the group box.
 				Exit Sub
 			Else
 				' Address and function code are parsed as hex, so "5A" means 0x5A. Text that is
@@ -145,7 +146,7 @@ Partial Public Class frmDeveloper
 			Dim DataInput(dataLength - 1) As Byte
 			If (bHaveDataByte = True) Then
 				For i As Integer = 0 To dataLength - 1
-					tempPara(i) = sDataString.Substring(i * 2, 2)
+					tempPara(i) = sDataString.Substring(i * 2, Math.Min(2, sDataString.Length - i * 2))
 					DataInput(i) = Convert.ToByte(tempPara(i), 16)
 				Next
 
@@ -183,8 +184,9 @@ Partial Public Class frmDeveloper
 			End If
 Exit_Sub:
 		End SyncLock
-
-		gbManCmd.Enabled = True
+		Finally
+			gbManCmd.Enabled = True
+		End Try
 	End Sub
 
 	Public Function AsciiStringToHexString(ByVal asciiString As String) As String
@@ -303,32 +305,28 @@ Exit_Sub:
 		End If
 
 		' MFR_VOUT_MAX
-		nMFR_VOUT_MAX = Decimal.Parse(txtMFR_VOUT_MAX.Text)
-		sResult = g_GW.MEG2K1X1Function.MFR_VOUT_MAX(Convert.ToByte(sAdapAddr, 16), Convert.ToByte("80", 16), Convert.ToByte("02", 16), nMFR_VOUT_MAX, False, True)
+		sResult = If(Decimal.TryParse(txtMFR_VOUT_MAX.Text, nMFR_VOUT_MAX), g_GW.MEG2K1X1Function.MFR_VOUT_MAX(Convert.ToByte(sAdapAddr, 16), Convert.ToByte("80", 16), Convert.ToByte("02", 16), nMFR_VOUT_MAX, False, True), "MFR_VOUT_MAX value is not a number")
 		If sResult <> "" Then
 			MsgBox("Error :" & sResult, MsgBoxStyle.OkOnly, "Management System")
 		Else
 		End If
 
 		' MFR_IOUT_MAX
-		nMFR_IOUT_MAX = Decimal.Parse(txtMFR_IOUT_MAX.Text)
-		sResult = g_GW.MEG2K1X1Function.MFR_IOUT_MAX(Convert.ToByte(sAdapAddr, 16), Convert.ToByte("80", 16), Convert.ToByte("02", 16), nMFR_IOUT_MAX, False, True)
+		sResult = If(Decimal.TryParse(txtMFR_IOUT_MAX.Text, nMFR_IOUT_MAX), g_GW.MEG2K1X1Function.MFR_IOUT_MAX(Convert.ToByte(sAdapAddr, 16), Convert.ToByte("80", 16), Convert.ToByte("02", 16), nMFR_IOUT_MAX, False, True), "MFR_IOUT_MAX value is not a number")
 		If sResult <> "" Then
 			MsgBox("Error :" & sResult, MsgBoxStyle.OkOnly, "Management System")
 		Else
 		End If
 
 		' MFR_POUT_MAX
-		nMFR_POUT_MAX = Decimal.Parse(txtMFR_POUT_MAX.Text)
-		sResult = g_GW.MEG2K1X1Function.MFR_POUT_MAX(Convert.ToByte(sAdapAddr, 16), Convert.ToByte("80", 16), Convert.ToByte("02", 16), nMFR_POUT_MAX, False, True)
+		sResult = If(Decimal.TryParse(txtMFR_POUT_MAX.Text, nMFR_POUT_MAX), g_GW.MEG2K1X1Function.MFR_POUT_MAX(Convert.ToByte(sAdapAddr, 16), Convert.ToByte("80", 16), Convert.ToByte("02", 16), nMFR_POUT_MAX, False, True), "MFR_POUT_MAX value is not a number")
 		If sResult <> "" Then
 			MsgBox("Error :" & sResult, MsgBoxStyle.OkOnly, "Management System")
 		Else
 		End If
 
 		' MFR_TAMBIENT_MAX
-		nMFR_TAMBIENT_MAX = Decimal.Parse(txtMFR_TAMBIENT_MAX.Text)
-		sResult = g_GW.MEG2K1X1Function.MFR_TAMBIENT_MAX(Convert.ToByte(sAdapAddr, 16), Convert.ToByte("80", 16), Convert.ToByte("02", 16), nMFR_TAMBIENT_MAX, False, True)
+		sResult = If(Decimal.TryParse(txtMFR_TAMBIENT_MAX.Text, nMFR_TAMBIENT_MAX), g_GW.MEG2K1X1Function.MFR_TAMBIENT_MAX(Convert.ToByte(sAdapAddr, 16), Convert.ToByte("80", 16), Convert.ToByte("02", 16), nMFR_TAMBIENT_MAX, False, True), "MFR_TAMBIENT_MAX value is not a number")
 		If sResult <> "" Then
 			MsgBox("Error :" & sResult, MsgBoxStyle.OkOnly, "Management System")
 		Else
