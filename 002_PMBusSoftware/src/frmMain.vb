@@ -117,9 +117,10 @@ Public Class frmMain
             Dim sMODULE_CURRENT_CODE As String = ""
             Dim sModuleAmountSettings As String = ""
             ' Cleared first so loading again does not duplicate models. A Model element without a
-            ' CommandList attribute throws, and the models added before it are kept.
+            ' Name or CommandList attribute throws, and the models added before it are kept.
             listInfoModelAll.Clear()
             For Each itemXMLNode In configXMLNodeList
+                sModelName = itemXMLNode.Attributes("Name").InnerText.ToString()
                 sMODULE_CURRENT_CODE = itemXMLNode.Attributes("CommandList").InnerText.ToString()
                 Dim objInfoModel As New InfoModel(sModelName, sCMDLIST, nSlotAmount, nFanAmount, sMODULE_CURRENT_CODE, sModuleAmountSettings)
                 listInfoModelAll.Add(objInfoModel)
@@ -526,8 +527,12 @@ Public Class frmMain
 
     End Sub
     Private Sub LoadMachineKind()
-        ' The layout is built only on the first successful connect. Later connects clear nothing
-        ' and just call Show on the same control, built from the model of that first connect.
+        ' The layout is rebuilt on every connect from the model just read, so it matches the
+        ' window size chosen in SetMainSize.
+        If Not IsNothing(m_machineKind) Then
+            m_machineKind.Dispose()
+            m_machineKind = Nothing
+        End If
         If IsNothing(m_machineKind) Then
             Me.Panel1.Controls.Clear()
             Dim nSlotAmount As Integer = m_model.GetSlotAmount
@@ -675,7 +680,7 @@ Public Class frmMain
             g_GW.Delta_TED_CloseComPort()
             Timer_ScanAddr.Stop()
             SetIsDisconnectClick(True)
-            ' The layout is hidden, not disposed, so the next connect reuses it.
+            ' The layout is hidden here; the next connect disposes it and builds a new one.
             If (Not IsNothing(m_machineKind)) Then m_machineKind.Hide()
             DisconnectStatus()
         Catch ex As Exception

@@ -371,8 +371,8 @@ Public Class ConnectMonitorTests
         Assert.Equal("STATUS : CONNECTED", main.lbTsStatus.Text)
     End Sub
 
-    ' Job 4: disconnect closes the port, stops polling and hides the layout; connecting again shows
-    ' the same layout filled anew.
+    ' Job 4: disconnect closes the port, stops polling and hides the layout; connecting again builds
+    ' the layout anew, also for another unit on the port.
     <Fact>
     Public Sub DisconnectClosesThePortAndConnectingAgainWorks()
         Dim f As New UnitFile("single")
@@ -394,8 +394,17 @@ Public Class ConnectMonitorTests
         Assert.Empty(UnitHarness.ClickConnect(main))
 
         AssertConnected(main, 1055, 755)
-        Assert.Same(kind, Layout(main))
+        Assert.True(kind.IsDisposed)
         AssertIdentity(main, f, "SIMU-S01", "R01")
+
+        ProgramHarness.Click(main.btnDisConn)
+        File.Copy(Path.Combine(UnitHarness.UnitsFolder, "multi", "TestSimulationMode.txt"), Path.Combine(m_h.Folder, "TestSimulationMode.txt"), True)
+        g_GW = New PMBus_Middleware.C_IO
+        Assert.Empty(UnitHarness.ClickConnect(main))
+
+        AssertConnected(main, 1180, 755)
+        Assert.IsType(Of MachineKindImageObjectLayer)(Layout(main))
+        AssertIdentity(main, New UnitFile("multi"), "SIMU-M5A5", "A2-BC-A1 R02")
     End Sub
 
     ' Closing the main window while a pass runs ends the program's message loop (run here as
