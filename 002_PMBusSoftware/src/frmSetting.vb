@@ -208,7 +208,7 @@ Public Class frmSetting
                     gbCC_CV_Mode.Enabled = False
                 ElseIf m_sREMOTE_CONTROL = "01" Then
                     rbRemote_Control.Checked = True
-                    gbCC_CV_Mode.Enabled = True
+                    gbCC_CV_Mode.Enabled = m_bCC_CV_Mode
                 End If
 
 
