@@ -164,7 +164,7 @@ Public Class frmSideRight
             pbPhysicalImage.Image = My.Resources.PhysicalImageDefault
             MsgBox("Background image「" & imageName & "」not exist!" & vbCrLf & _
                    "Please adding the image file in the folder.",
-                   MsgBoxStyle.Exclamation And MsgBoxStyle.OkOnly, "Warning!")
+                   MsgBoxStyle.Exclamation Or MsgBoxStyle.OkOnly, "Warning!")
         Else
             ' The bitmap keeps the file open until the image is disposed.
             pbPhysicalImage.Image = System.Drawing.Bitmap.FromFile(imagePath)
@@ -252,12 +252,12 @@ Public Class frmSideRight
                 Else
                     MsgBox("Module image「" & imageName & "」not exist!" & vbCrLf & _
                    "Please adding the image file in the folder.",
-                   MsgBoxStyle.Exclamation And MsgBoxStyle.OkOnly, "Warning!")
+                   MsgBoxStyle.Exclamation Or MsgBoxStyle.OkOnly, "Warning!")
                 End If
 
             Next
             ' All module pictures start hidden. Callers reveal them one by one.
-            For index As Integer = 0 To MixedModuleAmount - 1
+            For index As Integer = 0 To Me.TableLayoutPanelImage.Controls.Count - 1
                 ShowModuleImage(index, False)
             Next
         End If
