@@ -51,7 +51,7 @@ Public Class AccountTests
         Return New UserAccount().CheckLogin(sAccount, sPassword, sLevel)
     End Function
 
-    ' Job 1: the start with "System GUI" goes on to the main form, with the gateway made.
+    ' The start with "System GUI" goes on to the main form, with the gateway made.
     <Fact>
     Public Sub SystemGuiLoginGoesOnToTheMainWindow()
         Using w As New DialogWatcher()
@@ -80,7 +80,7 @@ Public Class AccountTests
         Assert.Null(g_GW)
     End Sub
 
-    ' Job 1: Exit, or closing the dialog without a good login, ends the program.
+    ' Exit, or closing the dialog without a good login, ends the program.
     <Fact>
     Public Sub ExitEndsTheProgram()
         Using w As New DialogWatcher()
@@ -124,7 +124,7 @@ Public Class AccountTests
         Assert.Equal("Advanced", sLevel)
     End Sub
 
-    ' Job 2: create an account; it gets the creator's level and is saved.
+    ' Create an account; it gets the creator's level and is saved.
     <Fact>
     Public Sub CreatedAccountIsSavedWithTheCreatorsLevel()
         Dim manage As ManageAccount = OpenManageAccount("Admin")
@@ -164,7 +164,7 @@ Public Class AccountTests
         Assert.Equal(3, New UserAccount().GetAccountAmount())
     End Sub
 
-    ' Job 2: change the logged-in account's password.
+    ' Change the logged-in account's password.
     <Fact>
     Public Sub PasswordChangeIsSavedForTheLoggedInAccount()
         Dim manage As ManageAccount = OpenManageAccount("Advanced")
@@ -202,7 +202,7 @@ Public Class AccountTests
         Assert.True(CanLogIn("Advanced", "Advanced"))
     End Sub
 
-    ' Job 2: the manager account deletes an account picked from the list.
+    ' The manager account deletes an account picked from the list.
     <Fact>
     Public Sub ManagerDeletesAnAccountFromTheList()
         Dim manage As ManageAccount = OpenManageAccount("SuperDevelopManager")

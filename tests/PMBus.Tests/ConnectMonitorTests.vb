@@ -69,7 +69,7 @@ Friend Class UnitFile
 End Class
 
 ''' <summary>
-''' Connecting to the simulated units, monitoring them and disconnecting (issue 5, jobs J7 to J9).
+''' Connecting to the simulated units, monitoring them and disconnecting.
 ''' Expected readings come from the unit's rows through the program's conversion rules; the alarm
 ''' states are those the rows' STATUS_WORD bits give (OutputBase.SetValue_STATUS_WORD).
 ''' </summary>
@@ -198,7 +198,7 @@ Public Class ConnectMonitorTests
     End Sub
 #End Region
 
-    ' Job 1: one slot. STATUS_WORD 0x0400 sets bit 10 only, so the state is "FANS".
+    ' One slot. STATUS_WORD 0x0400 sets bit 10 only, so the state is "FANS".
     <Fact>
     Public Sub ConnectsToTheSingleSlotUnit()
         Dim f As New UnitFile("single")
@@ -223,7 +223,7 @@ Public Class ConnectMonitorTests
         Assert.False(LeftPanel(main).PanelRunningStatus.Visible)
     End Sub
 
-    ' Job 1: five slots, module A2 in slots 1-3, the two-output module BC in slot 4, A1 in slot 5.
+    ' Five slots, module A2 in slots 1-3, the two-output module BC in slot 4, A1 in slot 5.
     ' States: 4-2 has STATUS_WORD 0x8020 (Overvoltage and VOUT; Overvoltage comes first in the prompt
     ' order); 5 has no status bit but IOUT 10.50 A above its IOUT_MAX 10.00 A, so "Overload".
     <Fact>
@@ -241,7 +241,7 @@ Public Class ConnectMonitorTests
         Assert.False(main.miPFC.Visible)
     End Sub
 
-    ' Job 1: 14 slots in two rows (slots 1-8 below, 9-14 above); modules A2 A2 A1 AB A2 A2 start at
+    ' 14 slots in two rows (slots 1-8 below, 9-14 above); modules A2 A2 A1 AB A2 A2 start at
     ' slots 1, 4, 7, 8, 9, 12. States from STATUS_WORD: 4 has 0x0004 (Temperature), 7 has 0x0040
     ' (OFF), 12 has 0x8008 (Undervoltage before VOUT).
     <Fact>
@@ -284,7 +284,7 @@ Public Class ConnectMonitorTests
         Assert.Equal("PFC=OK, 1=OK, 4-1=OK, 4-2=Overvoltage, 5=Overload", Alarms(main))
     End Sub
 
-    ' Job 2: a model name without the space-separated parts, or whose module codes end in a
+    ' A model name without the space-separated parts, or whose module codes end in a
     ' separator, gives no slot amount.
     <Theory>
     <InlineData("SIMU-S01", "")>
@@ -304,7 +304,7 @@ Public Class ConnectMonitorTests
         Assert.Empty(UnitHarness.Find(Of MachineKindBase)(main))
     End Sub
 
-    ' Job 2: without the model's command list only MFR_MODEL and the adapter commands are in use, so
+    ' Without the model's command list only MFR_MODEL and the adapter commands are in use, so
     ' the device search stops at its first command.
     <Fact>
     Public Sub ConnectWithoutTheModelsCommandListStops()
@@ -320,7 +320,7 @@ Public Class ConnectMonitorTests
         Assert.True(main.btnConn.Enabled)
     End Sub
 
-    ' Job 2: a multi-slot unit whose slot status lacks bit 0 (the PFC) is not searched further.
+    ' A multi-slot unit whose slot status lacks bit 0 (the PFC) is not searched further.
     <Fact>
     Public Sub ConnectStopsWhenThePFCIsMissing()
         UnitHarness.Prepare(m_h, "multi")
@@ -335,7 +335,7 @@ Public Class ConnectMonitorTests
         Assert.True(main.btnConn.Enabled)
     End Sub
 
-    ' Job 3: the simulated unit answers READ_VOUT with what VOUT_COMMAND last wrote; readings of the
+    ' The simulated unit answers READ_VOUT with what VOUT_COMMAND last wrote; readings of the
     ' single layout are taken on every second pass of the poll timer.
     <Fact>
     Public Sub PollingShowsAChangedReading()
@@ -352,7 +352,7 @@ Public Class ConnectMonitorTests
         Assert.Equal("STATUS : CONNECTED", main.lbTsStatus.Text)
     End Sub
 
-    ' Job 3: each module is read in its own page; a VOUT_COMMAND written in page 5 changes that
+    ' Each module is read in its own page; a VOUT_COMMAND written in page 5 changes that
     ' module's GET_MODULE_STATUS reply only.
     <Fact>
     Public Sub PollingReadsEachModuleInItsPage()
@@ -371,7 +371,7 @@ Public Class ConnectMonitorTests
         Assert.Equal("STATUS : CONNECTED", main.lbTsStatus.Text)
     End Sub
 
-    ' Job 4: disconnect closes the port, stops polling and hides the layout; connecting again builds
+    ' Disconnect closes the port, stops polling and hides the layout; connecting again builds
     ' the layout anew, also for another unit on the port.
     <Fact>
     Public Sub DisconnectClosesThePortAndConnectingAgainWorks()

@@ -159,7 +159,7 @@ Public Class DialogTests
         Assert.Equal(Color.Gray, f.lbLight_FirstALERT.BackColor)
     End Sub
 
-    ' Job 1: alarm details from the single-slot cell's status link.
+    ' Alarm details from the single-slot cell's status link.
     <Fact>
     Public Sub AlarmDetailsShowTheFaultsAndClearThem()
         Dim main As frmMain = UnitHarness.Connect(m_h, "single")
@@ -195,7 +195,7 @@ Public Class DialogTests
         Assert.Equal("OK", status.Text)
     End Sub
 
-    ' Job 1: alarm details from a multi-slot alarm-table row. Row "4-2" is the second output of the
+    ' Alarm details from a multi-slot alarm-table row. Row "4-2" is the second output of the
     ' two-output module in slot 4: PAGE 4, then PHASE 2 select its section of the unit.
     <Fact>
     Public Sub AlarmTableRowShowsItsOutputsFaultsAndClearsThem()
@@ -302,7 +302,7 @@ Public Class DialogTests
         GetType(TrackBar).GetMethod("OnScroll", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(bar, {EventArgs.Empty})
     End Sub
 
-    ' Job 2: output settings of the single-slot unit; OK writes the new set point.
+    ' Output settings of the single-slot unit; OK writes the new set point.
     <Fact>
     Public Sub OutputSettingsShowTheOutputAndOkWritesTheNewVoltage()
         Dim main As frmMain = UnitHarness.Connect(m_h, "single")
@@ -419,7 +419,7 @@ Public Class DialogTests
         Assert.False(f.nudIout_OC_Fault_Limit.Enabled)
     End Sub
 
-    ' Job 3: module settings of a module in slot 1; Apply (through OK) writes the changed IOUT_MAX.
+    ' Module settings of a module in slot 1; Apply (through OK) writes the changed IOUT_MAX.
     <Fact>
     Public Sub ModuleSettingsShowTheModuleAndWriteIoutMax()
         Dim main As frmMain = UnitHarness.Connect(m_h, "multi")
@@ -528,7 +528,7 @@ Public Class DialogTests
         Assert.All(opened, Sub(c) Assert.True(Readings(c).Count > counts(opened.IndexOf(c)), c.Text))
     End Sub
 
-    ' Job 4: the output's V, I and T labels and the single slot's fan label.
+    ' The output's V, I and T labels and the single slot's fan label.
     <Fact>
     Public Sub OutputAndFanLabelsOpenChartsOfTheRecentValues()
         Dim main As frmMain = UnitHarness.Connect(m_h, "single")
@@ -539,7 +539,7 @@ Public Class DialogTests
                                                   (output.lbREAD_FAN_SPEED_1, " Fan Speed", 8400.0)})
     End Sub
 
-    ' Job 4: the left panel's linked labels (image layout).
+    ' The left panel's linked labels (image layout).
     <Fact>
     Public Sub LeftPanelLabelsOpenChartsThatFollowThePolls()
         Dim main As frmMain = UnitHarness.Connect(m_h, "multi")
@@ -555,7 +555,7 @@ Public Class DialogTests
 
 #Region "PFC window"
 
-    ' Job 5: the PFC menu of a developer in developer mode opens the front end's cell; its Settings
+    ' The PFC menu of a developer in developer mode opens the front end's cell; its Settings
     ' and ModuleSettings open for slot 0.
     <Fact>
     Public Sub PfcWindowShowsTheFrontEndAndOpensItsSettings()

@@ -32,7 +32,6 @@ Public Class MainWindowTests
         m_h.Dispose()
     End Sub
 
-    ' Job 3
     <Fact>
     Public Sub MainWindowOpensWithItsToolbarReadyToConnect()
         Assert.Equal("Configurable Power Management System v03.16", m_main.Text)
@@ -103,7 +102,6 @@ Public Class MainWindowTests
         Assert.False(m_main.btnDisConn.Enabled)
     End Sub
 
-    ' Job 3: About
     <Fact>
     Public Sub AboutShowsTheAboutBox()
         Using w As New DialogWatcher()

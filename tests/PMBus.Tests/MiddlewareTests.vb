@@ -70,7 +70,6 @@ Public Class MiddlewareTests
         Return sLine.Split(","c).Select(Function(s) s.Trim()).ToArray()
     End Function
 
-    ' Job 1
     <Fact>
     Public Sub ReadReturnsTheValueOfItsSimulatedReply()
         Dim io As C_IO = OpenIO("READ_VOUT")
@@ -82,7 +81,6 @@ Public Class MiddlewareTests
         Assert.Equal(1000D, decVoltage)
     End Sub
 
-    ' Job 2
     <Fact>
     Public Sub VoutCommandWriteRewritesItsRowAndTheReadVoutRow()
         Dim io As C_IO = OpenIO("READ_VOUT", "VOUT_COMMAND", "GET_MODULE_STATUS")
@@ -102,7 +100,7 @@ Public Class MiddlewareTests
         Assert.Equal(1200D, decRead(1))
     End Sub
 
-    ' Job 3: also when no reply has come since the program started.
+    ' A closed port is reported as such, also before any reply has come.
     <Fact>
     Public Sub ClosedPortGivesComPortIsClosed()
         Dim io As C_IO = OpenIO("READ_VOUT")
@@ -159,7 +157,7 @@ Public Class MiddlewareTests
         Assert.Equal("PSU-TEST-01", sModel)
     End Sub
 
-    ' Job 4. A settings row without a value is skipped.
+    ' A settings row without a value is skipped.
     <Fact>
     Public Sub MonitorModeAppendsSentAndReceivedFrames()
         File.WriteAllText(Path.Combine(m_sDir, "TestManageMode.txt"), "MODE,VALUE" & vbCrLf & "TestDeveloperMode" & vbCrLf & "TestMonitorMode,1" & vbCrLf & "TestSimulationMode,1" & vbCrLf)
