@@ -111,18 +111,18 @@ Public Class frmMain
             configXMLNode = configXml.SelectSingleNode("/Configurations/Models")
             Dim configXMLNodeList As XmlNodeList = configXMLNode.SelectNodes("Model")
             Dim sModelName As String = ""
-            Dim sCMDLIST As String = ""
+            Dim sType As String = ""
             Dim nSlotAmount As Integer = 1
-            Dim nFanAmount As Integer = 0
-            Dim sMODULE_CURRENT_CODE As String = ""
-            Dim sModuleAmountSettings As String = ""
+            Dim nOutputAmount As Integer = 0
+            Dim sCommandList As String = ""
+            Dim sImage As String = ""
             ' Cleared first so loading again does not duplicate models. A Model element without a
             ' Name or CommandList attribute throws, and the models added before it are kept.
             listInfoModelAll.Clear()
             For Each itemXMLNode In configXMLNodeList
                 sModelName = itemXMLNode.Attributes("Name").InnerText.ToString()
-                sMODULE_CURRENT_CODE = itemXMLNode.Attributes("CommandList").InnerText.ToString()
-                Dim objInfoModel As New InfoModel(sModelName, sCMDLIST, nSlotAmount, nFanAmount, sMODULE_CURRENT_CODE, sModuleAmountSettings)
+                sCommandList = itemXMLNode.Attributes("CommandList").InnerText.ToString()
+                Dim objInfoModel As New InfoModel(sModelName, sType, nSlotAmount, nOutputAmount, sCommandList, sImage)
                 listInfoModelAll.Add(objInfoModel)
             Next
         Catch ex As Exception
