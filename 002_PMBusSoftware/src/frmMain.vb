@@ -529,26 +529,21 @@ Public Class frmMain
     Private Sub LoadMachineKind()
         ' The layout is rebuilt on every connect from the model just read, so it matches the
         ' window size chosen in SetMainSize.
-        If Not IsNothing(m_machineKind) Then
-            m_machineKind.Dispose()
-            m_machineKind = Nothing
+        If Not IsNothing(m_machineKind) Then m_machineKind.Dispose()
+        Me.Panel1.Controls.Clear()
+        Dim nSlotAmount As Integer = m_model.GetSlotAmount
+        ' The slot thresholds here must match SetMainSize so the layout fits the window size
+        ' chosen there.
+        If (nSlotAmount > 9) Then
+            m_machineKind = New MachineKindDoubleObjectLayer(m_model, Me.m_refFormPFC, Me)
+        ElseIf (nSlotAmount > 1) Then
+            m_machineKind = New MachineKindImageObjectLayer(m_model, Me.m_refFormPFC, Me, m_refFormDemo)
+        ElseIf (nSlotAmount = 1) Then
+            m_machineKind = New MachineKindSingle(m_model)
         End If
-        If IsNothing(m_machineKind) Then
-            Me.Panel1.Controls.Clear()
-            Dim nSlotAmount As Integer = m_model.GetSlotAmount
-            ' The slot thresholds here must match SetMainSize so the layout fits the window size
-            ' chosen there.
-            If (nSlotAmount > 9) Then
-                m_machineKind = New MachineKindDoubleObjectLayer(m_model, Me.m_refFormPFC, Me)
-            ElseIf (nSlotAmount > 1) Then
-                m_machineKind = New MachineKindImageObjectLayer(m_model, Me.m_refFormPFC, Me, m_refFormDemo)
-            ElseIf (nSlotAmount = 1) Then
-                m_machineKind = New MachineKindSingle(m_model)
-            End If
-            Me.Panel1.Controls.Add(m_machineKind)
-            m_machineKind.Anchor = AnchorStyles.Top Or AnchorStyles.Left
-            m_machineKind.Location = New Point(0, 0)
-        End If
+        Me.Panel1.Controls.Add(m_machineKind)
+        m_machineKind.Anchor = AnchorStyles.Top Or AnchorStyles.Left
+        m_machineKind.Location = New Point(0, 0)
         m_machineKind.Show()
     End Sub
     Private Sub LoadFormPFCEntryPoint()
