@@ -3,16 +3,17 @@ Partial Public Class frmAlarms
 
     ''' <summary>
     ''' Resets every indicator to the idle colour and nothing else: it does not change the caption
-    ''' or read any device state. All 80 light labels declared above are listed here. A new light
-    ''' must also be added here, or it keeps whatever colour it last had when Init runs again.
+    ''' or read any device state. All 104 lights declared in the designer files are listed here. A
+    ''' new light must also be added here, or it keeps whatever colour it last had when Init runs
+    ''' again.
     ''' </summary>
     Public Sub Init()
         ' Kept in one local so the idle colour can be changed in a single place for all lights.
         Dim colorGray As Color = Color.Gray
 
-        ' This first group follows the names of the summary lights. The groups below run in a
-        ' different order from the declarations, so search by name when matching a light to its
-        ' reset line.
+        ' This first group follows the names of the summary lights, then their second copies. The
+        ' groups below run in a different order from the declarations, so search by name when
+        ' matching a light to its reset line.
         lbLight_None_Above.BackColor = colorGray
         lbLight_CML.BackColor = colorGray
         lbLight_Temperature.BackColor = colorGray
@@ -29,6 +30,22 @@ Partial Public Class frmAlarms
         lbLight_INPUT.BackColor = colorGray
         lbLight_IOUT.BackColor = colorGray
         lbLight_VOUT.BackColor = colorGray
+        lbLight_None_Above2.BackColor = colorGray
+        lbLight_CML2.BackColor = colorGray
+        lbLight_Temperature2.BackColor = colorGray
+        lbLight_Undervoltage2.BackColor = colorGray
+        lbLight_Overcurrent2.BackColor = colorGray
+        lbLight_Overvoltage2.BackColor = colorGray
+        lbLight_OFF2.BackColor = colorGray
+        lbLight_Busy2.BackColor = colorGray
+        lbLight_Unknown2.BackColor = colorGray
+        lbLight_Other2.BackColor = colorGray
+        lbLight_FANS2.BackColor = colorGray
+        lbLight_POWER_GOOD2.BackColor = colorGray
+        lbLight_MFR2.BackColor = colorGray
+        lbLight_INPUT2.BackColor = colorGray
+        lbLight_IOUT2.BackColor = colorGray
+        lbLight_VOUT2.BackColor = colorGray
 
         ' This block mixes output voltage, output current, output power, input and temperature
         ' lights, plus the numbered Label lights. Those take the same grey reset as the named
@@ -82,8 +99,8 @@ Partial Public Class frmAlarms
         lbLight_AC_LOSS.BackColor = colorGray
         lbLight_IOUTMaxMin.BackColor = colorGray
 
-        ' Fan lights come in pairs for fan 1 and fan 2. FirstALERT is reset with this group, not
-        ' with the summary lights above.
+        ' Fan lights come in pairs for fan 1 and fan 2, then fan 3 and fan 4. FirstALERT is reset
+        ' with this group, not with the summary lights above.
         lbLight_AirflowWarn_FANS_1_2.BackColor = colorGray
         lbLight_AirflowFault_FANS_1_2.BackColor = colorGray
         lbLight_Fan2_OverSpeed.BackColor = colorGray
@@ -92,6 +109,14 @@ Partial Public Class frmAlarms
         lbLight_Fan1Warn.BackColor = colorGray
         lbLight_Fan2Fault.BackColor = colorGray
         lbLight_Fan1Fault.BackColor = colorGray
+        lbLight_AirflowWarn_STATUS_FANS_3_4.BackColor = colorGray
+        lbLight_AirflowFault_FANS_3_4.BackColor = colorGray
+        lbLight_Fan4_OverSpeed.BackColor = colorGray
+        lbLight_Fan3_OverSpeed.BackColor = colorGray
+        lbLight_Fan4Warn.BackColor = colorGray
+        lbLight_Fan3Warn.BackColor = colorGray
+        lbLight_Fan4Fault.BackColor = colorGray
+        lbLight_Fan3Fault.BackColor = colorGray
         lbLight_FirstALERT.BackColor = colorGray
 
         ' The two reserved lights are still reset, so they always start grey like the rest.

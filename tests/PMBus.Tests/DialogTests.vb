@@ -145,7 +145,7 @@ Public Class DialogTests
     ''' <summary>
     ''' The lamps a single-slot unit's STATUS_ replies light: STATUS_WORD 0x0400 (bit 10, FANS) and
     ''' STATUS_FANS_1_2 0x10 (bit 4, fan 2 warning). A one-slot unit has no STATUS_INPUT or
-    ''' STATUS_OTHER, so their lamps are never read and stay grey.
+    ''' STATUS_OTHER, so their lamps are never read and stay grey, as do the fan 3 and 4 lamps.
     ''' </summary>
     Private Shared Sub AssertSingleSlotLamps(ByVal f As frmAlarms, ByVal faults As Color)
         Assert.Equal(faults, f.lbLight_FANS.BackColor)
@@ -157,6 +157,7 @@ Public Class DialogTests
         Next
         Assert.Equal(Color.Gray, f.lbLight_OVFault_INPUT.BackColor)
         Assert.Equal(Color.Gray, f.lbLight_FirstALERT.BackColor)
+        Assert.Equal(Color.Gray, f.lbLight_Fan3Fault.BackColor)
     End Sub
 
     ' Alarm details from the single-slot cell's status link.
@@ -174,6 +175,7 @@ Public Class DialogTests
 
                                         ' READ FAULTS reads again: lamps put back to grey light up anew.
                                         f.Init()
+                                        Assert.Equal(Color.Gray, f.lbLight_FANS2.BackColor)
                                         ProgramHarness.Click(f.btnREAD_FAULTS)
                                         AssertSingleSlotLamps(f, Color.Red)
 
